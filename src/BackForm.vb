@@ -89,7 +89,7 @@ Partial Public Class BackForm
     ''' </summary>
     Private Sub BackForm_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Me.Visible = True Then
-            loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+            loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
             BackForm_auto()
         Else
             Form1.mainTimer.Start()
@@ -445,7 +445,7 @@ Partial Public Class BackForm
     End Sub
     ''' <summary>
     ''' Turns off the cloud copy after a PIN check. The drive is stored as a single space, not an
-    ''' empty string. The file name differs from the one loaded only in case.
+    ''' empty string.
     ''' </summary>
     Private Sub noneBut_Click(sender As Object, e As EventArgs) Handles noneBut.Click
         If Val(pinSetup0.pinBackup0) <> 0 Then
@@ -477,5 +477,180 @@ Partial Public Class BackForm
     End Sub
     Private Sub restoreBut_MouseEnter(sender As Object, e As EventArgs) Handles restoreBut.MouseEnter
         helpbox.Text = " Click to Restore an old backup from " & topath & "   NOTE- Ring MILELOR to check First."
+    End Sub
+    ''' <summary>
+    ''' Fills the drive list and sets every box from the saved setup. Button1 runs it again to
+    ''' refresh the drive list.
+    ''' </summary>
+    Private Sub BackForm_Load(sender As Object, e As EventArgs)
+        Backfolderlist.SelectedIndex = CInt(Val(AllSetup0.backupFold0))
+        drivelistBox.Items.Clear()
+        driveindex = 0
+        For Each info In GetGetInfo()
+            drivelistBox.Items.Add(info.Name)
+            If Mid(info.Name, 1, 2) = Trim(CompSetup0.BackDrive0) Then driveindex = drivelistBox.Items.Count - 1
+        Next
+        drivelistBox.SelectedIndex = driveindex
+        PictureCk.Checked = CompSetup0.BackPictures0 = "1"
+        docmanCk.Checked = CompSetup0.BackDocman0 = "1"
+        sign4Ck.Checked = CompSetup0.backsign40 = "1"
+        autobkCk.Checked = CompSetup0.BackAuto0 = "1"
+        cloudCK.Checked = CompSetup0.doCloudBackup0 = "1"
+        CoCk1.Checked = CompSetup0.backcompany10 = "1"
+        CoCk2.Checked = CompSetup0.backcompany20 = "1"
+        CoCk3.Checked = CompSetup0.backcompany30 = "1"
+        CoCk4.Checked = CompSetup0.backcompany40 = "1"
+        CoCk5.Checked = CompSetup0.backcompany50 = "1"
+        CoCk6.Checked = CompSetup0.backcompany60 = "1"
+        CoCk7.Checked = CompSetup0.backcompany70 = "1"
+        CoCk8.Checked = CompSetup0.backcompany80 = "1"
+        CoCk9.Checked = CompSetup0.backcompany90 = "1"
+        CoCk10.Checked = CompSetup0.backcompany100 = "1"
+        If Val(CompSetup0.backcopys0) > 0 Then copysBox.Text = Trim(CompSetup0.backcopys0)
+        If Trim(CompSetup0.BackTime0) <> "" Then DateTimePicker1.Text = Trim(CompSetup0.BackTime0)
+        PathLabel.Text = Trim(pinSetup0.cloudDrive0)
+        If autobkCk.Checked Then
+            timeLabel.Text = Trim(CompSetup0.BackTime0)
+        Else
+            timeLabel.Text = "Auto Off"
+        End If
+    End Sub
+    ''' <summary>
+    ''' The backup place is the drive and the chosen folder, e.g. "E:\BIZZBACK".
+    ''' </summary>
+    Private Sub drivelistBox_SelectedIndexChanged(sender As Object, e As EventArgs)
+        If drivelistBox.SelectedIndex < 0 Or Backfolderlist.SelectedIndex < 0 Then Exit Sub
+        topath = Mid(drivelistBox.SelectedItem.ToString, 1, 2) & "\" & Trim(Backfolderlist.SelectedItem.ToString)
+    End Sub
+    ''' <summary>
+    ''' Copies the files of a folder and counts each one on the progress bar.
+    ''' </summary>
+    Private Sub copyfiles(fromdir As String, todir As String)
+        If Not Directory.Exists(fromdir) Then Exit Sub
+        Directory.CreateDirectory(todir)
+        For Each f As String In Directory.GetFiles(fromdir)
+            File.Copy(f, todir & "\" & Path.GetFileName(f), True)
+            If ProgressBar1.Value < ProgressBar1.Maximum Then ProgressBar1.Value += 1
+        Next
+    End Sub
+    ''' <summary>
+    ''' Copies backFrom into a new dated folder under place\getbwfolder(backFrom), with the ticked
+    ''' extra folders, then removes the oldest copies beyond the number to keep.
+    ''' </summary>
+    Private Function copyback(place As String) As Boolean
+        Dim fold As String = ""
+        getbwfolder(fold, backFrom)
+        Dim dest As String = place & "\" & fold
+        Dim copy As String = dest & "\" & Format(Now, "yyyyMMdd-HHmmssfff")
+        Try
+            ProgressBar1.Value = 0
+            ProgressBar1.Maximum = Directory.GetFiles(backFrom).Length + 1
+            copyfiles(backFrom, copy)
+            If PictureCk.Checked Then copyfiles(backFrom & "pictures", copy & "\pictures")
+            If docmanCk.Checked Then copyfiles(backFrom & "docman", copy & "\docman")
+            If sign4Ck.Checked Then copyfiles(backFrom & "signatures", copy & "\signatures")
+            Dim copies() As String = Directory.GetDirectories(dest)
+            Array.Sort(copies)
+            For I = 0 To copies.Length - 1 - CInt(Val(copysBox.Text))
+                Directory.Delete(copies(I), True)
+            Next
+        Catch
+            Return False
+        End Try
+        Return True
+    End Function
+    Public Sub backupsub()
+        drivelistBox_SelectedIndexChanged(Nothing, Nothing)
+        If Not copyback(topath) Then
+            MsgBox("The Backup could not be written to " & topath & vbCr & "Check the Drive is plugged in and not read only.", MsgBoxStyle.Critical, "Backup")
+            Exit Sub
+        End If
+        If cloudCK.Checked And Trim(pinSetup0.cloudDrive0) <> "" Then
+            If Not copyback(Trim(pinSetup0.cloudDrive0)) Then MsgBox("The 2nd copy could not be written to " & Trim(pinSetup0.cloudDrive0), MsgBoxStyle.Critical, "Backup")
+        End If
+        MsgBox("Backup of " & backFrom & " done to " & topath, MsgBoxStyle.Information, "Backup")
+    End Sub
+    ''' <summary>
+    ''' The timed backup: the same copies as backupsub, with no messages.
+    ''' </summary>
+    Public Sub autoBackup()
+        drivelistBox_SelectedIndexChanged(Nothing, Nothing)
+        copyback(topath)
+        If cloudCK.Checked And Trim(pinSetup0.cloudDrive0) <> "" Then copyback(Trim(pinSetup0.cloudDrive0))
+        doneback = Now.DayOfYear
+    End Sub
+    ''' <summary>
+    ''' Copies the newest backup of the current company back into its folder. Returns that backup,
+    ''' or "" when there is none.
+    ''' </summary>
+    Public Function restoresub() As String
+        drivelistBox_SelectedIndexChanged(Nothing, Nothing)
+        Dim fold As String = ""
+        getbwfolder(fold, NetPath)
+        If Not Directory.Exists(topath & "\" & fold) Then Return ""
+        Dim copies() As String = Directory.GetDirectories(topath & "\" & fold)
+        If copies.Length = 0 Then Return ""
+        Array.Sort(copies)
+        Dim newest As String = copies(copies.Length - 1)
+        ProgressBar1.Value = 0
+        ProgressBar1.Maximum = Directory.GetFiles(newest).Length + 1
+        copyfiles(newest, NetPath)
+        For Each folder As String In Directory.GetDirectories(newest)
+            copyfiles(folder, NetPath & Path.GetFileName(folder))
+        Next
+        Return newest
+    End Function
+    Private Sub restoreBut_Click(sender As Object, e As EventArgs)
+        If MsgBox("Restore " & bizName & " from its newest backup in " & topath & " ?" & vbCr & "The files in " & NetPath & " will be replaced.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Restore") = MsgBoxResult.No Then Exit Sub
+        Rub = restoresub()
+        If Rub = "" Then
+            MsgBox("No backup of this company was found in " & topath, MsgBoxStyle.Exclamation, "Restore")
+        Else
+            MsgBox("Restored from " & Rub, MsgBoxStyle.Information, "Restore")
+        End If
+    End Sub
+    ''' <summary>
+    ''' The accountant's copy: ledger.exe and Util.fil with every named company's data folder.
+    ''' </summary>
+    Private Sub AcctBut_Click(sender As Object, e As EventArgs)
+        drivelistBox_SelectedIndexChanged(Nothing, Nothing)
+        loadNoPath("Util.fil", 0, 1, 2, utln)
+        Dim names() As String = {Utilfile0.Bname10, Utilfile0.Bname20, Utilfile0.Bname30, Utilfile0.Bname40, Utilfile0.Bname50, Utilfile0.Bname60, Utilfile0.Bname70, Utilfile0.Bname80, Utilfile0.Bname90, Utilfile0.Bname100}
+        Dim paths() As String = {Utilfile0.Bpath10, Utilfile0.Bpath20, Utilfile0.Bpath30, Utilfile0.Bpath40, Utilfile0.Bpath50, Utilfile0.Bpath60, Utilfile0.Bpath70, Utilfile0.Bpath80, Utilfile0.Bpath90, Utilfile0.Bpath100}
+        Dim acct As String = topath & "\ACCOUNTANT"
+        Try
+            Directory.CreateDirectory(acct)
+            If File.Exists("ledger.exe") Then File.Copy("ledger.exe", acct & "\ledger.exe", True)
+            File.Copy("Util.fil", acct & "\Util.fil", True)
+            For I = 0 To 9
+                If Trim(names(I)) <> "" Then
+                    Dim fold As String = ""
+                    getbwfolder(fold, Trim(paths(I)))
+                    ProgressBar1.Value = 0
+                    copyfiles(Trim(paths(I)), acct & "\" & fold)
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("The Accountants Copy could not be written to " & acct & vbCr & ex.Message, MsgBoxStyle.Critical, "Backup")
+            Exit Sub
+        End Try
+        MsgBox("Accountants Copy done to " & acct, MsgBoxStyle.Information, "Backup")
+    End Sub
+    Private Sub BrowseBut_Click(sender As Object, e As EventArgs)
+        If Val(pinSetup0.pinBackup0) <> 0 Then
+            PasswordForm.Label2.Text = "Backup Pin"
+            password = 2
+            PasswordForm.ShowDialog()
+            Me.BringToFront()
+            If password = 0 Then
+                Exit Sub
+            End If
+        End If
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        pinSetup0.cloudDrive0 = FolderBrowserDialog1.SelectedPath
+        PathLabel.Text = FolderBrowserDialog1.SelectedPath
+        cloudCK.Checked = True
+        saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        savesetup()
     End Sub
 End Class

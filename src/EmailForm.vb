@@ -42,7 +42,7 @@ Public Class EmailForm
 
         ' Reloaded on each show so both checkboxes match the stored values. Val of a non-number
         ' gives 0, which clears them.
-        loadone("muSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         If Val(CompSetup0.mailReadReceipt0) = 0 Then
             ReadreceiptCk.Checked = False
@@ -146,11 +146,8 @@ Public Class EmailForm
 
         ' try to create and register Outlook instance
         Try
-            ' With throwOnError True, a missing Outlook registration throws, and the function
-            ' returns InitializationFailed.
-            Dim ApplicationType As Type = Type.GetTypeFromProgID( _
-               "Outlook.Application", True)
-            oApp = Activator.CreateInstance(ApplicationType)
+            ' A missing Outlook registration throws, and the function returns InitializationFailed.
+            oApp = CreateObject("Outlook.Application")
         Catch ex As Exception
             hadError = True
         End Try
@@ -477,11 +474,11 @@ Public Class EmailForm
 
     Private Sub SaveSettingsbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveSettingsbut.Click
 
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
 
         pinSetup0.EmailSMTP0 = Trim(HostnameTxt.Text) & " "
         pinSetup0.EmailAdd0 = Trim(FromTxt.Text) & " "
-        saveone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         UserNameBox.Text = Trim(pinSetup0.smtpUser0)
         PassWordBox.Text = Trim(pinSetup0.smtpPassword0)
         portBox.Text = Trim(pinSetup0.port0)
@@ -891,13 +888,13 @@ Public Class EmailForm
             ' Entry 2 flips GetContacts0, saves it and rebuilds the list. Entries 2 and 3 reopen
             ' the dropdown so another pick can follow.
             If contact = 2 Then
-                loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+                loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
                 If pinSetup0.GetContacts0 = "1" Then
                     pinSetup0.GetContacts0 = "0"
                 Else
                     pinSetup0.GetContacts0 = "1"
                 End If
-                saveone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+                saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
                 getcontacts()
 
                 toBoxcombo.Refresh()
@@ -1050,7 +1047,7 @@ Public Class EmailForm
     End Sub
     Private Sub ReadreceiptCk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadreceiptCk.Click
         ' Each settings change reloads the record, sets its own field and saves it again.
-        loadone("muSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         If ReadreceiptCk.Checked Then
             CompSetup0.mailReadReceipt0 = "1"
@@ -1059,11 +1056,11 @@ Public Class EmailForm
 
         End If
 
-        saveone("muSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        saveone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
     End Sub
 
     Private Sub copyCk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles copyCk.Click
-        loadone("muSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         If copyCk.Checked Then
             CompSetup0.copyemail0 = "1"
@@ -1072,7 +1069,7 @@ Public Class EmailForm
 
         End If
 
-        saveone("muSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        saveone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
     End Sub
 
     Public Sub SendDefault( _

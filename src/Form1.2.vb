@@ -33,7 +33,7 @@ Partial Public Class Form1
         ' Only serials whose first four characters, in any case, match one of these four prefixes
         ' may start; any other serial hands over to Loadfiles.exe and End stops the process at
         ' once.
-        If UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "D9FL" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "D9YR" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "D9OM" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "TRIA" Then
+        If UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "3XFL" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "3XYR" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "3XOM" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "TRIA" Then
             loadprogram("Loadfiles.exe", 0, 1, 0)
             End
         End If
@@ -49,17 +49,17 @@ Partial Public Class Form1
             saveNoPath("Util.fil", 0, 1, 2, utln)
         End If
 
-        ' Each name is the first three serial characters, lower-cased, plus a suffix. Any missing
+        ' Each name is the first three serial characters plus a suffix. Any missing
         ' file calls PUP with "31".
-        Dim info0 As New FileInfo(LCase(Mid(Utilfile0.serialNum0, 1, 3) & "sysbt9.dll"))
+        Dim info0 As New FileInfo(Mid(Utilfile0.serialNum0, 1, 3) & "sysb3x.dll")
         If Not info0.Exists Then
             PUP(Mid(Utilfile0.serialNum0, 1, 3), "31", 1)
         End If
-        Dim info10 As New FileInfo(LCase(Mid(Utilfile0.serialNum0, 1, 3) & "syspt9.dll"))
+        Dim info10 As New FileInfo(Mid(Utilfile0.serialNum0, 1, 3) & "sysp3x.dll")
         If Not info10.Exists Then
             PUP(Mid(Utilfile0.serialNum0, 1, 3), "31", 1)
         End If
-        Dim info20 As New FileInfo(LCase(Mid(Utilfile0.serialNum0, 1, 3) & "syswt9.dll"))
+        Dim info20 As New FileInfo(Mid(Utilfile0.serialNum0, 1, 3) & "sysw3x.dll")
         If Not info20.Exists Then
             PUP(Mid(Utilfile0.serialNum0, 1, 3), "31", 1)
         End If
@@ -217,7 +217,7 @@ Partial Public Class Form1
                     loadpro = 1
                     loadone("AllSetup.fil", 0, 1, 6, SUln)
 
-                    loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+                    loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
                     ' A non-blank notused0 is moved into smtpPassword0 and blanked to 12 spaces to
                     ' keep the field width. The save means this runs only once.
                     If Len(Trim(pinSetup0.notused0)) > 0 Then
@@ -337,7 +337,7 @@ Partial Public Class Form1
 
                 loadNoPath("Util.fil", 0, 1, 2, utln)
                 ' A serial that is not recognised is saved as "TRIAL".
-                If UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "D9FL" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "D9YR" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "D9OM" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "TRIA" Then
+                If UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "3XFL" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "3XYR" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "3XOM" And UCase(Mid(Utilfile0.serialNum0, 1, 4)) <> "TRIA" Then
                     Utilfile0.serialNum0 = "TRIAL"
                 End If
 
@@ -412,7 +412,7 @@ Partial Public Class Form1
             LOADHEAD()
         End If
     End Sub
-    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         ' Do some time-consuming work on this thread.
         Dim worker As BackgroundWorker = CType(sender, BackgroundWorker)
@@ -436,7 +436,26 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub UtilityBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' The main timer pops up the memo form for a new memo of this user, and starts the automatic
+    ''' backup once a day when its time is reached.
+    ''' </summary>
+    Private Sub mainTimer_Tick(sender As Object, e As EventArgs) Handles mainTimer.Tick
+        If File.Exists(memoPath & "memo-" & usernum & ".fil") Then
+            loadNoPath(memoPath & "memo-" & usernum & ".fil", 0, 1, 9, memoLn)
+            If memorec0.memotag0 = "1" And Not memoForm.Visible Then
+                memoForm.NameLabel.Text = Trim(User0(CInt(Val(memorec0.From0))).username0)
+                memoForm.Show()
+            End If
+        End If
+        If CompSetup0.BackAuto0 = "1" And doneback <> Now.DayOfYear And Format(Now, "HH:mm") >= Trim(CompSetup0.BackTime0) Then
+            doneback = Now.DayOfYear
+            backstart = 1
+            BackForm.Show()
+        End If
+    End Sub
+
+    Private Sub UtilityBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles UtilityBut.MouseEnter
 
         UtilityPanel.Visible = True
         MainPanel.Visible = False

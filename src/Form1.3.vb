@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub ProgramBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ProgramBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgramBut.MouseEnter
         ProgramPanel.Visible = True
         MainPanel.Visible = False
         WebPanel.Visible = False
@@ -23,7 +23,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub WebBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WebBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebBut.MouseEnter
         WebPanel.Visible = True
         MainPanel.Visible = False
         ProgramPanel.Visible = False
@@ -42,7 +42,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub MainBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PurchaseBut2.MouseEnter, whtBut.Enter, dateLabel.MouseEnter, dateLabel.Enter, dateLabel.Click, Label7.MouseEnter
+    Private Sub MainBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PurchaseBut2.MouseEnter, whtBut.Enter, dateLabel.MouseEnter, dateLabel.Enter, dateLabel.Click, Label7.MouseEnter, MainBut.MouseEnter, whtBut.MouseEnter
 
         helptag.Visible = False
         WebPanel.Visible = False
@@ -92,7 +92,7 @@ Partial Public Class Form1
         LoadOldVersionDataBut.Focus()
     End Sub
 
-    Private Sub Tminbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tminbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tminbut.Click
 
         ' Form2 is shown before this form hides, so one menu window stays on screen.
         Form2.Show()
@@ -102,13 +102,13 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub texitbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub texitbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles texitbut.Click
         ' End stops the process at once after Exit, so no further form events run.
         Application.Exit()
         End
     End Sub
 
-    Private Sub ToolbarCheck_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolbarCheck_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarCheck.CheckedChanged, ToolbarChange.CheckedChanged
         'change to toolbar
         If CheckExit = 1 Then
             CheckExit = 0
@@ -139,22 +139,22 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CalulatorBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CalulatorBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalulatorBut.Click
         loadprogram("calc.exe", 1, 0, 0)
     End Sub
 
-    Private Sub BWHomeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BWHomeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BWHomeBut.Click
         loadprogram("https://www.vendor.example/", 1, 0, 0)
     End Sub
 
     Private Sub GoogleBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleBut.Click
         loadprogram("https://www.google.com/search?q=vendor.example", 1, 0, 0)
     End Sub
-    Private Sub BWNewsBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BWNewsBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BWNewsBut.Click
         loadprogram("https://www.vendor.example/news.html", 1, 0, 0)
     End Sub
 
-    Private Sub UpdatesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdatesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdatesBut.Click
         'LINK TO  DOWNLOAD UPDATE
         Dim response As MsgBoxResult
 
@@ -186,50 +186,50 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub LedgerBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LedgerBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerBut.Click
         loadprogram("ledger.exe", 0, 0, 0)
     End Sub
 
 
-    Private Sub DesignerBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DesignerBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DesignerBut.Click
         loadheadfile = 0
         loadprogram("designer.exe", 0, 0, 0)
         Application.Exit()
     End Sub
 
 
-    Private Sub Creditors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Creditors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Creditors.Click
         loadprogram("creditors.exe", 0, 0, 0)
     End Sub
 
-    Private Sub DiaryBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DiaryBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DiaryBut.Click
         loadprogram("diary.exe", 0, 0, 0)
     End Sub
 
-    Private Sub PhoneBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PhoneBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PhoneBut.Click
         loadprogram("phone.exe", 0, 0, 0)
     End Sub
 
-    Private Sub InvoiceBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InvoiceBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvoiceBut.Click
         loadprogram("invoice.exe", 0, 0, 0)
     End Sub
-    Private Sub StockBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StockBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockBut.Click
         loadprogram("stock.exe", 0, 0, 0)
     End Sub
 
-    Private Sub OrdersBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OrdersBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OrdersBut.Click
         loadprogram("order.exe", 0, 0, 0)
     End Sub
 
-    Private Sub wagesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub wagesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wagesBut.Click
         loadprogram("Wages.exe", 0, 0, 0)
     End Sub
 
-    Private Sub POSaleBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub POSaleBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles POSaleBut.Click
         loadprogram("point.exe", 0, 0, 0)
     End Sub
 
-    Private Sub DocumentsBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DocumentsBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentsBut.Click
         ' With ToolbarChange set, the toolbar form replaces this menu before the document manager
         ' opens.
         If ToolbarChange.Checked = True Then
@@ -242,12 +242,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub HelpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HelpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpBut.Click
         'load help
         loadhelp("menu.htm")
     End Sub
 
-    Private Sub Backup_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Backup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Backup.Click
         ' The timer is stopped only when backstart is 0; otherwise it keeps running while backup
         ' is open.
         If backstart = 0 Then
@@ -257,7 +257,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub UnlockBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UnlockBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnlockBut.Click
         ' UNLOCK PROGRAM : requires code to unlock
         J = 0
 
@@ -284,31 +284,31 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub DesignerBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseBut.MouseEnter
+    Private Sub DesignerBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseBut.MouseEnter, DesignerBut.MouseEnter, CalulatorBut.MouseEnter, Backup.MouseEnter, UnlockBut.MouseEnter, UninstallBut.MouseEnter
         HelpBox.Text = sender.Tag
     End Sub
 
-    Private Sub BWHomeBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleBut.MouseEnter
+    Private Sub BWHomeBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleBut.MouseEnter, BWHomeBut.MouseEnter, mailMemoBut.MouseEnter, EmailBWBut.MouseEnter, emailbut.MouseEnter, BWNewsBut.MouseEnter, UpdatesBut.MouseEnter, ooffBut.MouseEnter
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub LoadOldVersionDataBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadOldVersionDataBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadOldVersionDataBut.MouseEnter
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub DiaryBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swapBut4.MouseEnter, swapBut3.MouseEnter, swapBut2.MouseEnter, swapBut1.MouseEnter, abortBut.MouseEnter, dessignbut2.MouseEnter
+    Private Sub DiaryBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swapBut4.MouseEnter, swapBut3.MouseEnter, swapBut2.MouseEnter, swapBut1.MouseEnter, abortBut.MouseEnter, dessignbut2.MouseEnter, DiaryBut.MouseEnter
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub LedgerBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LedgerBut_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerBut.MouseEnter, PhoneBut.MouseEnter, OrdersBut.MouseEnter, StockBut.MouseEnter, InvoiceBut.MouseEnter, Creditors.MouseEnter, POSaleBut.MouseEnter, wagesBut.MouseEnter, DocumentsBut.MouseEnter
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub ToolbarCheck_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxheightCk.MouseEnter, scrollbutCk.MouseEnter, autohideoffCk.MouseEnter
+    Private Sub ToolbarCheck_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxheightCk.MouseEnter, scrollbutCk.MouseEnter, autohideoffCk.MouseEnter, ToolbarCheck.MouseEnter, ToolbarChange.MouseEnter, maxallCk.MouseEnter, BuzCombo.MouseEnter, salesCombo.MouseEnter, addCompanyBut.MouseEnter, compChgBut.MouseEnter, UserChangeBut.MouseEnter, swapBut.MouseEnter, LoginBut.MouseEnter
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub EmailBWBut_Click(sender As Object, e As EventArgs)
+    Private Sub EmailBWBut_Click(sender As Object, e As EventArgs) Handles EmailBWBut.Click
         ' The timer is paused around the email step and restarted only after the PIN setup is
         ' reread.
         mainTimer.Stop()
@@ -317,21 +317,21 @@ Partial Public Class Form1
         EmailCust()
         Activate()
         BringToFront()
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         mainTimer.Start()
     End Sub
 
-    Private Sub HelpBut_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Panel2.MouseEnter
+    Private Sub HelpBut_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Panel2.MouseEnter, HelpBut.MouseEnter, Tminbut.MouseEnter, texitbut.MouseEnter
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub LoadOldVersionDataBut_Click(sender As Object, e As EventArgs)
+    Private Sub LoadOldVersionDataBut_Click(sender As Object, e As EventArgs) Handles LoadOldVersionDataBut.Click
         loadprogram("Import.exe", 0, 0, 0)
         loadheadfile = 0
         Application.Exit()
     End Sub
 
-    Private Sub UninstallBut_Click(sender As Object, e As EventArgs)
+    Private Sub UninstallBut_Click(sender As Object, e As EventArgs) Handles UninstallBut.Click
 
         ' Val reads non-numeric text as 0, so such a master PIN counts as no PIN.
         If Val(pinSetup0.pinMaster0).Equals(0) = True Then
@@ -352,7 +352,7 @@ Partial Public Class Form1
 ''' CompanyNum0 is 1-based, so index 0 becomes company 1. An index of -1 gives 0, which matches none
 ''' of the branches below and leaves the path and name as they were.
 ''' </summary>
-Public Sub BuzCombo_SelectedIndexChanged(sender As Object, e As EventArgs)
+Public Sub BuzCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles BuzCombo.SelectedIndexChanged
 'save combo
 'main form selection
 Utilfile0.CompanyNum0 = BuzCombo.SelectedIndex + 1
@@ -466,7 +466,7 @@ LOADHEAD()
 End Sub
 
 
-    Public Sub addCompanyBut_Click(sender As Object, e As EventArgs)
+    Public Sub addCompanyBut_Click(sender As Object, e As EventArgs) Handles addCompanyBut.Click
 
 
         ' The unlock option is hidden and cleared so this dialog only checks the company PIN.
@@ -501,7 +501,7 @@ End Sub
     End Sub
 
 
-    Private Sub Panel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Panel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel1.Click
         LOADHEAD()
     End Sub
 
@@ -526,7 +526,7 @@ End Sub
         End If
     End Sub
 
-    Private Sub ooffBut_Click(sender As Object, e As EventArgs)
+    Private Sub ooffBut_Click(sender As Object, e As EventArgs) Handles ooffBut.Click
         loadprogram("soffice.exe", 1, 0, 1)
     End Sub
 
@@ -556,7 +556,7 @@ End Sub
         End If
     End Sub
 
-    Private Sub emailbut_Click(sender As Object, e As EventArgs)
+    Private Sub emailbut_Click(sender As Object, e As EventArgs) Handles emailbut.Click
         mainTimer.Stop()
         message1 = " "
         ' 1 here versus 0 in EmailBWBut_Click is the only difference between the two email
@@ -565,7 +565,7 @@ End Sub
         EmailCust()
         Activate()
         BringToFront()
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         mainTimer.Start()
     End Sub
 

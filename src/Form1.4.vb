@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     'Required by the Windows Form Designer
 
-    Private Sub UserChangeBut_Click(sender As Object, e As EventArgs)
+    Private Sub UserChangeBut_Click(sender As Object, e As EventArgs) Handles UserChangeBut.Click
         H = salesCombo.SelectedIndex
 
         If H = -1 Then
@@ -26,7 +26,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub salesCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub salesCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles salesCombo.KeyDown
 
         If e.KeyData = Keys.Enter Then
             Dim ctrl As Control = sender
@@ -81,14 +81,14 @@ Partial Public Class Form1
         Loop
     End Sub
 
-    Private Sub salesCombo_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub salesCombo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles salesCombo.Leave
         H = salesCombo.SelectedIndex
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         pinSetup0.user0 = Format(Val(User0(H + 1).userNum0), "00")
         saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
     End Sub
 
-    Private Sub mailMemoBut_Click(sender As Object, e As EventArgs)
+    Private Sub mailMemoBut_Click(sender As Object, e As EventArgs) Handles mailMemoBut.Click
         loadprogram("MemoMail.exe")
     End Sub
 
@@ -117,7 +117,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub maxCk_CheckedChanged(sender As Object, e As EventArgs) Handles maxheightCk.CheckedChanged
+    Private Sub maxCk_CheckedChanged(sender As Object, e As EventArgs) Handles maxallCk.CheckedChanged, maxheightCk.CheckedChanged
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         If maxallCk.Checked Then
             pinSetup0.MaxList0 = "1"
@@ -216,7 +216,7 @@ Partial Public Class Form1
 
         End If
         emailordertag = 0
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         mainTimer.Start()
         Me.Show()
         Activate()
@@ -288,9 +288,47 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Panel6_Click(sender As Object, e As EventArgs)
+    Private Sub Panel6_Click(sender As Object, e As EventArgs) Handles Panel6.Click
         TransparencyKey = RGB(131, 131, 211)
         Form2.TransparencyKey = Color.LightSlateGray
+    End Sub
+
+    Private Sub Panel2_DoubleClick(sender As Object, e As EventArgs) Handles Panel2.DoubleClick
+        MainPanel.Visible = False
+        swapPanel.Visible = True
+        swapPanel.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Makes letterhead N (the button's last digit) this computer's letterhead, when its files are
+    ''' in the company folder.
+    ''' </summary>
+    Private Sub swapBut1_Click(sender As Object, e As EventArgs) Handles swapBut1.Click, swapBut2.Click, swapBut3.Click, swapBut4.Click
+        Dim num As String = Strings.Right(sender.Name, 1)
+        If Not System.IO.File.Exists(NetPath & "lhead" & num & ".fil") Or Not System.IO.File.Exists(NetPath & "lheadpic" & num & ".jpg") Then Exit Sub
+        FileCopy(NetPath & "lhead" & num & ".fil", NetPath & "lhead-" & computer & ".fil")
+        FileCopy(NetPath & "lheadpic" & num & ".jpg", NetPath & "lheadpic-" & computer & ".jpg")
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        pinSetup0.letterheadnum0 = num
+        saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        abortBut_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The printed order: the letterhead, then the order of message1 line by line.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        On Error Resume Next
+        Call PrintLetterhead(e)
+        PFontSize = 10
+        PFontBold = False
+        PFontItalic = False
+        Dim lineNum As Integer = 0
+        For Each s As String In Split(message1, Chr(13) & Chr(10))
+            PrintText(e, s, 100, 250 + lineNum * 18, True)
+            lineNum = lineNum + 1
+        Next
+        e.HasMorePages = False
     End Sub
 
     'Form overrides dispose to clean up the component list.

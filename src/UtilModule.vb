@@ -550,7 +550,7 @@ l0:
         PForeColor = Color.Black
     End Sub
     Public Sub loaddate() 'simple
-        dateday0 = Right("0" & LTrim(Str(Day(Now))), 2)
+        dateday0 = Right("0" & LTrim(Str(DateAndTime.Day(Now))), 2)
         datemonth0 = Right("0" & LTrim(Str(Month(Now))), 2)
         datedash0 = "-"
         dateyear0 = Mid(Str(Year(Now)), 2, 4)
@@ -621,6 +621,28 @@ l0:         'for record locking
         MsgBox(openname & Str(DiaryEndi) & "OR a Record could not be loaded " & Err.Description)
         maxi = 0
     End Sub
+    ''' <summary>
+    ''' Shows in one message the diary alarms due now for this user or for all users.
+    ''' </summary>
+    Public Sub alarmcall()
+        Rub = alarmlist()
+        If Rub <> "" Then MsgBox(Rub, MsgBoxStyle.Information + MsgBoxStyle.SystemModal, "DIARY ALARMS")
+    End Sub
+    ''' <summary>
+    ''' The due alarms of alarm.fil (written by the diary), one time, name, phone and description each.
+    ''' </summary>
+    Public Function alarmlist() As String
+        alarmlist = ""
+        If Not File.Exists(NetPath & "alarm.fil") Then Exit Function
+        alarmEndi = 0
+        LOADDiaryFile(NetPath & "alarm.fil", alarmEndi, alarmLn)
+        For alarmrecnum = 1 To alarmEndi
+            alarmrec0 = diaryArray0(alarmrecnum)
+            If Trim(alarmrec0.user0) = "" Or Val(alarmrec0.user0) = usernum Then
+                alarmlist = alarmlist & Trim(alarmrec0.alarmtime0) & "  " & Trim(alarmrec0.name0) & "  " & Trim(alarmrec0.phone0) & vbCr & Trim(alarmrec0.description0) & vbCr & vbCr
+            End If
+        Next
+    End Function
     Public Sub LOADuser(ByVal openname As String, ByRef endi As Integer, ByVal typ As Integer, ByVal ln As Integer)
         Dim errcnt As Integer = 0
         On Error GoTo l0
@@ -684,7 +706,7 @@ l0:         'for record locking
         '5 = change file from new computer
         ' serial numbr = param1 / stat = param2
         '*********************************
-        dateday0 = Right("0" & LTrim(Str(Day(Now))), 2)
+        dateday0 = Right("0" & LTrim(Str(DateAndTime.Day(Now))), 2)
         datemonth0 = Right("0" & LTrim(Str(Month(Now))), 2)
         datedash0 = "-"
         dateyear0 = Mid(Str(Year(Now)), 2, 4)
@@ -699,9 +721,9 @@ l0:         'for record locking
                 pupfile0.nam0 = xout.PadRight(10)
                 pupfile0.stat0 = (Val(todaynumber) + Val(Param2)).ToString.PadRight(10)
                 pupfile0.number0 = (hourNow * Date.Now.Minute + 256).ToString.PadRight(10)
-                saveNoPath(LCase(Param1) & "sysb3x.dll", 1, 1, 30, 30)
-                saveNoPath(LCase(Param1) & "sysp3x.dll", 1, 1, 30, 30)
-                saveNoPath(LCase(Param1) & "sysw3x.dll", 1, 1, 30, 30)
+                saveNoPath(Param1 & "sysb3x.dll", 1, 1, 30, 30)
+                saveNoPath(Param1 & "sysp3x.dll", 1, 1, 30, 30)
+                saveNoPath(Param1 & "sysw3x.dll", 1, 1, 30, 30)
                 Exit Sub
                 'loads stat from pupfile0 appends number and puts it into param2
             Case 2
@@ -749,7 +771,7 @@ l0:
                     Else
                         If Mid(Param2, 1, 1) = "0" Or Mid(Param2, 1, 1) = Chr(45) Then
                             pupfile0.stat0 = (Val(todaynumber) + 30).ToString.PadRight(10)
-                            saveNoPath(LCase(Param1) & "sysp3x.dll", 1, 1, 30, 30)
+                            saveNoPath(Param1 & "sysp3x.dll", 1, 1, 30, 30)
                         End If
                     End If
                     If UCase(Mid(Utilfile0.serialNum0 & "    ", 6, 1)) = "E" Or UCase(Mid(Utilfile0.serialNum0 & "    ", 7, 1)) = "E" Then
@@ -758,7 +780,7 @@ l0:
                     Else
                         If Mid(Param2, 1, 1) = "0" Or Mid(Param2, 1, 1) = Chr(45) Then
                             pupfile0.stat0 = (Val(todaynumber) + 30).ToString.PadRight(10)
-                            saveNoPath(LCase(Param1) & "sysw3x.dll", 1, 1, 30, 30)
+                            saveNoPath(Param1 & "sysw3x.dll", 1, 1, 30, 30)
                         End If
                     End If
                     Exit Sub
@@ -776,7 +798,7 @@ l0:
                     Else
                         If Mid(Param2, 1, 1) = "0" Or Mid(Param2, 1, 1) = Chr(45) Then
                             pupfile0.stat0 = (Val(todaynumber) + 30).ToString.PadRight(10)
-                            saveNoPath(LCase(Param1) & "sysp3x.dll", 1, 1, 30, 30)
+                            saveNoPath(Param1 & "sysp3x.dll", 1, 1, 30, 30)
                         End If
                     End If
                     If UCase(Mid(Utilfile0.serialNum0 & "    ", 6, 1)) = "E" Or UCase(Mid(Utilfile0.serialNum0 & "    ", 7, 1)) = "E" Then
@@ -785,7 +807,7 @@ l0:
                     Else
                         If Mid(Param2, 1, 1) = "0" Or Mid(Param2, 1, 1) = Chr(45) Then
                             pupfile0.stat0 = (Val(todaynumber) + 30).ToString.PadRight(10)
-                            saveNoPath(LCase(Param1) & "sysw3x.dll", 1, 1, 30, 30)
+                            saveNoPath(Param1 & "sysw3x.dll", 1, 1, 30, 30)
                         End If
                     End If
                     Exit Sub
@@ -846,6 +868,7 @@ l0:
         If typ = 6 Then FileGet(1, AllSetup0, rcnum) 'makes company setup changes same for all
         If typ = 7 Then FileGet(1, CompSetup0, rcnum) 'needed for orders/invoices to load 0n change of company
         If typ = 15 Then FileGet(1, HEADtag0(rcnum), 1)
+        If typ = 16 Then FileGet(1, docmanform.Docrec0, rcnum)
         If typ = 26 Then FileGet(1, pinSetup0, rcnum)
         FileClose(1)
         Exit Sub
@@ -1026,7 +1049,7 @@ l0:
         On Error Resume Next
         MsgBox("HELP FILES COULD NOT LOAD " & Rub)
     End Sub
-    Public Sub loadprogram(ByVal program As String, ByVal noDir As Integer, ByVal noMin As Integer, Optional ByVal off As Integer = 0)
+    Public Sub loadprogram(ByVal program As String, Optional ByVal noDir As Integer = 0, Optional ByVal noMin As Integer = 0, Optional ByVal off As Integer = 0)
         If Form1.ToolbarChange.Checked = True And noMin = 0 Then
             'is a pemanant toolbar
             Form2.Show()
@@ -1086,7 +1109,7 @@ next5:
         Dim mtgno As String = ""
         Dim fromnum As String
         Dim emailchanged As Integer = 0
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         loadone("AllSetup.fil", 0, 1, 6, SUln)
         loadNoPath("Util.fil", 0, 1, 2, utln)
         Dim fil As FileInfo = New FileInfo(Mid(Utilfile0.serialNum0, 1, 3) & "sysb3x.dll")

@@ -1,4 +1,0 @@
-Partial Class orderForm
-    Inherits System.Windows.Forms.Form
-
-End Class
