@@ -756,7 +756,7 @@ Public Class EmailForm
         Catch
             contactDir = "c:\users\all users\"
         End Try
-        contactDir = contactDir.Remove(contactDir.LastIndexOf("\"))
+        contactDir = Path.GetDirectoryName(contactDir)
         contactDir = contactDir & "\contacts"
         contactsPath = contactDir
         Dim fileReader As String
