@@ -459,6 +459,7 @@ Text = CurDir() & "\" & "BW Main Menu - " & bizName
 
 pathlabel.Text = NetPath
 loadheadfile = 0
+salesCombo.Items.Clear()
 loadpro = 0
 Form1_VisibleChanged(Nothing, Nothing)
 LOADHEAD()
