@@ -79,7 +79,7 @@ Public Module Harness
         For Each b In Controls(form).OfType(Of Button)()
             If b.Text.Replace("&", "").Trim().Equals(caption, StringComparison.OrdinalIgnoreCase) Then
                 Fire(b, "Click")
-                If TypeOf form Is Form AndAlso b.DialogResult <> DialogResult.None Then CType(form, Form).DialogResult = b.DialogResult
+                If TypeOf form Is Form AndAlso CType(form, Form).DialogResult = DialogResult.None Then CType(form, Form).DialogResult = b.DialogResult
                 Return True
             End If
         Next

@@ -1,6 +1,5 @@
 Public Class MenuTests
     ' Mono's message box gives its No button DialogResult Cancel, which Press then sets on the box: click No as a person does.
-    Private Shared ReadOnly PressNo As New Action(Of Form)(Sub(m) Fire(Controls(m).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "No"), "Click"))
 
     ''' <summary>What the code's "PROGRAM FILE COULD NOT LOAD" messages name, in order.</summary>
     Friend Shared Function NotLoaded() As String()
@@ -75,7 +74,7 @@ Public Class MenuTests
                  Answers.Enqueue("OK") : Answers.Enqueue("Yes")
                  Fire(f.UpdatesBut, "Click")
                  Application.DoEvents() ' takes the quit that Application.Exit posts, as the program's own loop would
-                 Answers.Enqueue("OK") : Answers.Enqueue(PressNo)
+                 Answers.Enqueue("OK") : Answers.Enqueue("No")
                  Fire(f.UpdatesBut, "Click")
                  Dim v = "https://www.vendor.example/"
                  Assert.Equal({v, v & "news.html", "https://www.google.com/search?q=vendor.example", "Warning", "Warning", "READ FIRST",
