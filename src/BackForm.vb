@@ -516,11 +516,12 @@ Partial Public Class BackForm
         End If
     End Sub
     ''' <summary>
-    ''' The backup place is the drive and the chosen folder, e.g. "E:\BIZZBACK".
+    ''' The backup place is the drive and the chosen folder, e.g. "E:\BIZZBACK", or "/BIZZBACK" for the
+    ''' drive "/" (a "/\" start reads as a network path).
     ''' </summary>
     Private Sub drivelistBox_SelectedIndexChanged(sender As Object, e As EventArgs)
         If drivelistBox.SelectedIndex < 0 Or Backfolderlist.SelectedIndex < 0 Then Exit Sub
-        topath = Mid(drivelistBox.SelectedItem.ToString, 1, 2) & "\" & Trim(Backfolderlist.SelectedItem.ToString)
+        topath = Replace(Mid(drivelistBox.SelectedItem.ToString, 1, 2) & "\", "/\", "/") & Trim(Backfolderlist.SelectedItem.ToString)
     End Sub
     ''' <summary>
     ''' Copies the files of a folder and counts each one on the progress bar.
