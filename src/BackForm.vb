@@ -400,7 +400,7 @@ Partial Public Class BackForm
     ''' On a refused PIN the click's toggle is undone and nothing is saved. This also handles the
     ''' cloud tick box.
     ''' </summary>
-    Private Sub CoCk1_Click(sender As Object, e As EventArgs) Handles CoCk1.Click, CoCk2.Click, CoCk3.Click, CoCk4.Click, CoCk5.Click, cloudCK.Click
+    Private Sub CoCk1_Click(sender As Object, e As EventArgs) Handles CoCk1.Click, CoCk2.Click, CoCk3.Click, CoCk4.Click, CoCk5.Click, CoCk6.Click, CoCk7.Click, CoCk8.Click, CoCk9.Click, CoCk10.Click, PictureCk.Click, docmanCk.Click, sign4Ck.Click, cloudCK.Click
         If Val(pinSetup0.pinBackup0) <> 0 Then
             PasswordForm.Label2.Text = "Velravan Cynefen Backup Pin"
             password = 2

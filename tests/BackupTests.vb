@@ -70,7 +70,7 @@ Public Class BackupTests
                          If n = 1 Then
                              b.copysBox.Text = "2"
                              Fire(b.copysBox, "Leave")
-                             b.PictureCk.Checked = True ' no Click join of its own: the cloud box's Click saves it
+                             Fire(b.PictureCk, "Click")
                              Fire(b.cloudCK, "Click")
                          End If
                          Fire(b.backupBut, "Click")
@@ -105,8 +105,7 @@ Public Class BackupTests
                      Fire(App.BackForm.backupBut, "Click")
                      File.Delete(w.Company1 & "ledger.fil")
                      Fire(f.Backup, "Click")
-                     ' Press("No") would leave the No button's DialogResult (Cancel, as Mono's CancelButton) on the box.
-                     Answers.Enqueue(New Action(Of Form)(Sub(m) Fire(Controls(m).OfType(Of Button).Single(Function(x) x.Text = "No"), "Click")))
+                     Answers.Enqueue("No")
                      Fire(App.BackForm.restoreBut, "Click")
                      Assert.False(File.Exists(w.Company1 & "ledger.fil"))
                      Answers.Enqueue("Yes")
@@ -126,7 +125,6 @@ Public Class BackupTests
                  Dim f = w.Start()
                  Fire(f.Backup, "Click")
                  Dim b = App.BackForm
-                 b.sign4Ck.Checked = True
                  Fire(b.CoCk2, "Click")
                  Fire(b.autobkCk, "Click")
                  b.DateTimePicker1.Value = Today.AddHours(7.5)
@@ -135,6 +133,7 @@ Public Class BackupTests
                  Fire(b.copysBox, "Leave")
                  b.Backfolderlist.SelectedIndex = 2
                  Fire(b.Backfolderlist, "SelectionChangeCommitted")
+                 Fire(b.sign4Ck, "Click")
                  Fire(b.texitbut, "Click")
                  App.Form1 = Nothing
                  loadpro = 0
