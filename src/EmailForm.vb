@@ -398,6 +398,9 @@ Public Class EmailForm
                 msg.Attachments.Add(New Attachment(File))
 
             Next
+            ' With files attached, a Body that is not Nothing makes Mono send the HTML view as a part
+            ' (with Nothing it lands before the first part). .NET leaves an empty Body out.
+            If al.Count > 0 Then msg.Body = ""
 
 
             Rub = "AlternateViews Error "
@@ -756,8 +759,7 @@ Public Class EmailForm
         Catch
             contactDir = "c:\users\all users\"
         End Try
-        contactDir = Path.GetDirectoryName(contactDir)
-        contactDir = contactDir & "\contacts"
+        contactDir = Path.Combine(Path.GetDirectoryName(contactDir), "contacts")
         contactsPath = contactDir
         Dim fileReader As String
         Dim dir As New DirectoryInfo(contactDir)
@@ -889,7 +891,7 @@ Public Class EmailForm
             ' the dropdown so another pick can follow.
             If contact = 2 Then
                 loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
-                If pinSetup0.GetContacts0 = "1" Then
+                If pinSetup0.GetContacts0 <> "0" Then
                     pinSetup0.GetContacts0 = "0"
                 Else
                     pinSetup0.GetContacts0 = "1"
