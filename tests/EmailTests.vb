@@ -49,7 +49,7 @@ Public Class EmailTests
                                                          picked = App.EmailForm.ToTxt.Text
                                                          c.SelectedIndex = items.FindIndex(Function(x) x.StartsWith("BOB SELLER"))
                                                          user = App.EmailForm.ToTxt.Text
-                                                         m.BeginInvoke(New Action(Sub() Fire(App.EmailForm.editUserBut, "Click")))
+                                                         Fire(App.EmailForm.editUserBut, "Click")
                                                      End Sub))
                  Answers.Enqueue("Bob Buyer")
                  Answers.Enqueue("bob@buy.example")
@@ -106,7 +106,7 @@ Public Class EmailTests
                                                          Fire(e.ReadreceiptCk, "Click")
                                                          Fire(e.Attachlst, "DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {attach}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                                                          ' Pressed after this answer returns, so that the harness answers the spell check.
-                                                         m.BeginInvoke(New Action(Sub() Press(m, "Send Message")))
+                                                         Press(m, "Send Message")
                                                      End Sub))
                  Answers.Enqueue(New Action(Of Form)(Sub(s)
                                                          Controls(s).OfType(Of TextBox).First().Text = "Price"

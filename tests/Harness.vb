@@ -55,23 +55,26 @@ Public Module Harness
         Next
         If modal Is Nothing Then Exit Sub
         handling.Add(modal)
-        Try
-            Dim text As String = modal.Text
-            Dim msg As FieldInfo = modal.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If msg IsNot Nothing Then text = text & ": " & CStr(msg.GetValue(modal))
-            Seen.Add(text)
-            Dim answer As Object = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
-            If TypeOf answer Is Action(Of Form) Then
-                CType(answer, Action(Of Form))(modal)
-            ElseIf answer Is Nothing Then
-                If Not Press(modal, "OK") AndAlso Not Press(modal, "Cancel") Then modal.Close()
-            ElseIf Not Press(modal, CStr(answer)) Then
-                Controls(modal).OfType(Of TextBox).First().Text = CStr(answer)
-                Press(modal, "OK")
-            End If
-        Finally
-            handling.Remove(modal)
-        End Try
+        Dim text As String = modal.Text
+        Dim msg As FieldInfo = modal.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If msg IsNot Nothing Then text = text & ": " & CStr(msg.GetValue(modal))
+        Seen.Add(text)
+        Dim answer As Object = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
+        ' Answered after this tick returns, so a dialog that the answer opens is answered too.
+        modal.BeginInvoke(New Action(Sub()
+                                         Try
+                                             If TypeOf answer Is Action(Of Form) Then
+                                                 CType(answer, Action(Of Form))(modal)
+                                             ElseIf answer Is Nothing Then
+                                                 If Not Press(modal, "OK") AndAlso Not Press(modal, "Cancel") Then modal.Close()
+                                             ElseIf Not Press(modal, CStr(answer)) Then
+                                                 Controls(modal).OfType(Of TextBox).First().Text = CStr(answer)
+                                                 Press(modal, "OK")
+                                             End If
+                                         Finally
+                                             handling.Remove(modal)
+                                         End Try
+                                     End Sub))
     End Sub
 
     ''' <summary>Clicks the button of the form captioned caption (without its &amp;).</summary>

@@ -46,7 +46,6 @@ Public Class OrderTests
     End Sub
 
     ''' <summary>Clicks No only (Press would then set the button's own DialogResult, Cancel in Mono's message box).</summary>
-    Private Shared ReadOnly No As New Action(Of Form)(Sub(m) Fire(Controls(m).OfType(Of Button).First(Function(b) b.Text = "No"), "Click"))
 
     <Fact>
     Public Sub MissingBuyerDetailsAndEmptyPaymentBoxesAreRefused()
@@ -76,14 +75,14 @@ Public Class OrderTests
                      Next
                  Next
                  Buyer(o) : o.Qty1.Text = "0"
-                 Answers.Enqueue(No)
+                 Answers.Enqueue("No")
                  Fire(o.ddbut, "Click")
                  Assert.False(o.PayPanel.Visible)
                  Answers.Enqueue("Yes")
                  Fire(o.ddbut, "Click")
                  Assert.True(o.DDPanel.Visible AndAlso o.PayPanel.Visible)
                  Seen.Clear()
-                 Answers.Enqueue(No)
+                 Answers.Enqueue("No")
                  Fire(o.printbut, "Click")
                  Assert.Equal(1, Seen.Count)
                  Assert.Contains("Not All Boxes have been Filled", Seen(0))
