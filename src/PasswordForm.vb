@@ -9,7 +9,8 @@ Public Class PasswordForm
     Private pinOk(3) As Boolean
 
     Private Sub PasswordForm_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
-        If Not Visible Then Exit Sub
+        ' A caller that hides "don't ask again" hides it for its own prompt only.
+        If Not Visible Then unlockck.Visible = True : Exit Sub
         chekCnt = 0
         pinBox.Text = ""
         pinBox.Select()
