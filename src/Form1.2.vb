@@ -419,9 +419,10 @@ Partial Public Class Form1
         EmailForm.Activate()
 
         ' loadprint still holds the value from before the field was forced to "1". If that was not
-        ' "1", LoadPrinter runs and loadprint is then written back into AllSetup.
+        ' "1", LoadPrinter runs (on the menu's thread, as it may ask) and loadprint is then written
+        ' back into AllSetup.
         If loadprint <> "1" Then
-            LoadPrinter()
+            Invoke(New MethodInvoker(AddressOf LoadPrinter))
         End If
         If loadprint <> "1" Then
             AllSetup0.checkA4Page0 = loadprint

@@ -92,7 +92,7 @@ Public Class EmailTests
                  Dim f = w.Start()
                  loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
                  pinSetup0.EmailSMTP0 = "127.0.0.1" : pinSetup0.port0 = "25" : pinSetup0.SSL0 = "0"
-                 pinSetup0.smtpUser0 = "" : pinSetup0.EmailAdd0 = "me@shop.example"
+                 pinSetup0.smtpUser0 = "me" : pinSetup0.EmailAdd0 = "me@shop.example"
                  saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
                  Dim tag As String = "T" & Now.Ticks
                  Dim attach As String = w.Bin & "/pricelist" & tag & ".txt"
