@@ -422,7 +422,7 @@ Partial Public Class Form1
         ' "1", LoadPrinter runs (on the menu's thread, as it may ask) and loadprint is then written
         ' back into AllSetup.
         If loadprint <> "1" Then
-            Invoke(New MethodInvoker(AddressOf LoadPrinter))
+            BeginInvoke(New MethodInvoker(AddressOf LoadPrinter))
         End If
         If loadprint <> "1" Then
             AllSetup0.checkA4Page0 = loadprint
