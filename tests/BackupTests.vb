@@ -135,9 +135,7 @@ Public Class BackupTests
                  Fire(b.Backfolderlist, "SelectionChangeCommitted")
                  Fire(b.sign4Ck, "Click")
                  Fire(b.texitbut, "Click")
-                 App.Form1 = Nothing
-                 loadpro = 0
-                 f = w.Start()
+                 f = w.Restart()
                  Fire(f.Backup, "Click")
                  b = App.BackForm
                  Assert.True(b.CoCk2.Checked)

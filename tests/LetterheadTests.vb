@@ -30,11 +30,8 @@ Public Class LetterheadTests
                  Assert.False(f.swapPanel.Visible)
                  Assert.True(f.MainPanel.Visible)
                  Assert.Equal("Third Letterhead Ltd", f.NameLabel.Text)
-                 App.Form1 = Nothing
-                 loadpro = 0 : loadheadfile = 0
                  HEAD0(1).textdata0 = ""
-                 pinSetup0.letterheadnum0 = ""
-                 f = w.Start()
+                 f = w.Restart()
                  Assert.Equal("Third Letterhead Ltd", f.NameLabel.Text)
                  Assert.Equal("3", pinSetup0.letterheadnum0)
                  Assert.Empty(Seen)

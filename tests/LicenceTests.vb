@@ -9,15 +9,6 @@ Friend Module LicenceSteps
         Next
     End Sub
 
-    ''' <summary>Starts the program again in the same folder, as a new run does.</summary>
-    Function NextStart(w As World) As Form1
-        App.Form1 = Nothing : App.Form2 = Nothing : App.EmailForm = Nothing : App.unlockForm = Nothing
-        App.BackForm = Nothing : App.PasswordForm = Nothing
-        loadpro = 0 : loadheadfile = 0 : showdaysleft = 0 : d = "" : J = 0
-        ChDir(w.Bin)
-        Return w.Start()
-    End Function
-
     Function SeenCount(text As String) As Integer
         Return Seen.Where(Function(s) s.StartsWith(text)).Count()
     End Function
@@ -52,7 +43,7 @@ Public Class LicenceTests
                  Assert.Contains("Unlocked", f.VersionLabel.Text)
 
                  MoveTrial(10)
-                 f = NextStart(w)
+                 f = w.Restart()
                  Assert.Contains("21 days left", f.VersionLabel.Text)
                  Assert.Equal(1, SeenCount("UNLOCK SOON: YOU HAVE ONLY 21 DAYS LEFT"))
 
@@ -64,7 +55,7 @@ Public Class LicenceTests
                                              Assert.True(CType(u, unlockForm).EmgBut.Enabled)
                                              Press(u, "Exit")
                                          End Sub))
-                 f = NextStart(w)
+                 f = w.Restart()
                  Done()
                  Assert.Contains("LOCKED", f.VersionLabel.Text)
                  Assert.Equal("UNLOCK NOW: BIZZ WIZZ IS NOW LOCKED", Left(Seen(0), 35))
@@ -87,7 +78,7 @@ Public Class LicenceTests
                                          End Sub))
                  Fire(f.UnlockBut, "Click")
                  Done()
-                 f = NextStart(w)
+                 f = w.Restart()
                  Assert.Contains("Serial No. = 3XFL-AB-12", f.VersionLabel.Text)
                  Assert.False(f.PurchaseButPanel.Visible)
                  loadNoPath("Util.fil", 0, 1, 2, utln)

@@ -145,12 +145,6 @@ Public Class MenuTests
              End Sub)
     End Sub
 
-    Private Shared Function Restart(w As World) As Form1
-        App.Form1 = Nothing : App.Form2 = Nothing
-        loadpro = 0 : pinSetup0 = Nothing : CompSetup0 = Nothing
-        Return w.Start()
-    End Function
-
     <Fact>
     Public Sub SettingsBoxesAreReadBackAfterARestart()
         OnUI(Sub()
@@ -158,13 +152,13 @@ Public Class MenuTests
                  Dim f = w.Start()
                  Dim boxes As Func(Of CheckBox()) = Function() {f.ToolbarCheck, f.ToolbarChange, f.maxallCk, f.maxheightCk, f.scrollbutCk, f.autohideoffCk}
                  For Each b In boxes().Except({f.maxallCk}) : b.Checked = True : Next
-                 f = Restart(w)
+                 f = w.Restart()
                  Assert.Equal({True, True, False, True, True, True}, boxes().Select(Function(b) b.Checked).ToArray())
                  Assert.True(App.Form2.Visible) ' always toolbar: the program starts as the toolbar
                  Assert.False(f.Visible)
                  f.maxallCk.Checked = True
                  Assert.False(f.maxheightCk.Checked)
-                 f = Restart(w)
+                 f = w.Restart()
                  Assert.Equal({True, True, True, False, True, True}, boxes().Select(Function(b) b.Checked).ToArray())
                  Assert.False(f.maxheightCk.Enabled)
                  Assert.Empty(Seen)

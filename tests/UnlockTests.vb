@@ -78,7 +78,7 @@ Public Class UnlockTests
                                              Answers.Enqueue(CancelCodeEmail(subjects))
                                              Fire(CType(x, unlockForm).EmgBut, "Click")
                                          End Sub))
-                 Dim f = NextStart(w)
+                 Dim f = w.Restart()
                  Done()
                  Assert.Equal({"UNLOCK CODE for "}, subjects)
                  Assert.Contains("7 days left", f.VersionLabel.Text)

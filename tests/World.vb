@@ -9,12 +9,7 @@ Public Class World
     Public ReadOnly Company2 As String = Root & "\B" & Guid.NewGuid().ToString("N").Substring(0, 8) & "\"
 
     Public Sub New(Optional companies As Integer = 1, Optional serial As String = "TRIAL")
-        App.Form1 = Nothing : App.Form2 = Nothing : App.BackForm = Nothing : App.EmailForm = Nothing
-        App.memoForm = Nothing : App.orderForm = Nothing : App.unlockForm = Nothing
-        App.PasswordForm = Nothing : App.docmanform = Nothing
-        loadpro = 0 : loadheadfile = 0 : showdaysleft = 0 : skiptag = 0 : CheckExit = 0
-        backstart = 0 : doneback = 0 : password = 0 : chekCnt = 0 : J = 0 : d = ""
-        emailordertag = 0 : Emailanytag = 0 : message1 = "" : contact = 0 : usernum = 0
+        Reset()
         Answers.Clear() : Seen.Clear()
         Directory.CreateDirectory(Bin)
         ChDir(Bin)
@@ -51,6 +46,17 @@ Public Class World
         saveone("AllSetup.fil", 0, 1, 6, SUln)
     End Sub
 
+    ''' <summary>The program's default forms and globals as a new run of the program has them.</summary>
+    Private Sub Reset()
+        App.Form1 = Nothing : App.Form2 = Nothing : App.BackForm = Nothing : App.EmailForm = Nothing
+        App.memoForm = Nothing : App.orderForm = Nothing : App.unlockForm = Nothing
+        App.PasswordForm = Nothing : App.docmanform = Nothing
+        loadpro = 0 : loadheadfile = 0 : showdaysleft = 0 : skiptag = 0 : CheckExit = 0
+        backstart = 0 : doneback = 0 : password = 0 : chekCnt = 0 : J = 0 : d = ""
+        emailordertag = 0 : Emailanytag = 0 : message1 = "" : contact = 0 : usernum = 0
+        pinSetup0 = Nothing : CompSetup0 = Nothing
+    End Sub
+
     ''' <summary>A record of spaces, as the suite's programs leave a new setup file.</summary>
     Public Shared Sub Blank(file As String, length As Integer)
         IO.File.WriteAllText(file, New String(" "c, length))
@@ -72,5 +78,12 @@ Public Class World
         App.Form1.Show()
         Application.DoEvents()
         Return App.Form1
+    End Function
+
+    ''' <summary>Starts the program again in the same folder, as a new run does.</summary>
+    Public Function Restart() As Form1
+        Reset()
+        ChDir(Bin)
+        Return Start()
     End Function
 End Class
