@@ -507,7 +507,7 @@ Partial Public Class BackForm
         CoCk9.Checked = CompSetup0.backcompany90 = "1"
         CoCk10.Checked = CompSetup0.backcompany100 = "1"
         If Val(CompSetup0.backcopys0) > 0 Then copysBox.Text = Trim(CompSetup0.backcopys0)
-        If Trim(CompSetup0.BackTime0) <> "" Then DateTimePicker1.Text = Trim(CompSetup0.BackTime0)
+        If IsDate(Trim(CompSetup0.BackTime0)) Then DateTimePicker1.Text = Trim(CompSetup0.BackTime0)
         PathLabel.Text = Trim(pinSetup0.cloudDrive0)
         If autobkCk.Checked Then
             timeLabel.Text = Trim(CompSetup0.BackTime0)

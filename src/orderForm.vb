@@ -40,7 +40,7 @@ Partial Public Class orderForm
     End Sub
 
     Private Sub texitbut_Click(sender As Object, e As EventArgs) Handles texitbut.Click
-        Hide()
+        Close()
         Form1.Show()
         Form1.Select()
     End Sub

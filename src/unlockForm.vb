@@ -31,7 +31,7 @@ Public Class unlockForm
     Private Sub ExitBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
            texitbut.Click, ExitBut.Click
         unlockBox.UseSystemPasswordChar = False
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub emailBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles emailBut.Click
         MsgBox("Please check you have setup your letter head in the [Designer] so it can be put onto the Email Automatically." & Chr(13) & Chr(13) & _
@@ -221,12 +221,12 @@ Public Class unlockForm
             PUP(Mid(Utilfile0.serialNum0, 1, 3), "7", 1)
             d = "7"
             saveNoPath("Util.fil", 0, 1, 2, utln)
-            Me.Hide()
+            Me.Close()
         Else
             MsgBox("You have used all your emergency unlocks")
         End If
 
-        ' The email runs on both branches, including after the form has hidden.
+        ' The email runs on both branches, including after the form has closed.
         Call emailBut_Click(Nothing, Nothing)
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -300,7 +300,7 @@ Public Class unlockForm
     End Sub
 
     Private Sub PurchaseBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PurchaseBut.Click
-        Me.Hide()
+        Me.Close()
         Call Form1.PurchaseBut_Click(sender, e)
     End Sub
 

@@ -153,6 +153,21 @@ Public Class BackupTests
     End Sub
 
     <Fact>
+    Public Sub TheWizardOpensOnANewCompanysNeverSavedSetup()
+        OnUI(Sub()
+                 Dim w As New World()
+                 File.Delete(w.Company1 & "MuSetup1.fil")
+                 w.Start()
+                 ' copied from a MuSetup.fil that nothing wrote: every field NULs, read back at the next start
+                 Assert.Contains(ChrW(0).ToString, File.ReadAllText(w.Company1 & "MuSetup1.fil"))
+                 Dim f = w.Restart()
+                 Fire(f.Backup, "Click")
+                 Assert.True(App.BackForm.Visible)
+                 Assert.Equal("Auto Off", App.BackForm.timeLabel.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BackAllCompaniesAndTheAccountantsCopyHoldBothCompanies()
         OnUI(Sub()
                  Dim w As New World(2)

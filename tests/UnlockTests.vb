@@ -137,6 +137,20 @@ Public Class UnlockTests
                  Assert.NotNull(order)
                  Assert.Contains("Order Total", message1)
                  Assert.True(f.Visible)
+                 Assert.True(f.Enabled)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitFromTheUnlockFormGivesTheMenuBack()
+        OnUI(Sub()
+                 Dim w As New World()
+                 Dim f = w.Start()
+                 Answers.Enqueue(Operate(Sub(x) Press(x, "Exit")))
+                 Fire(f.UnlockBut, "Click")
+                 Done()
+                 ' a menu left disabled takes no click
+                 Assert.True(f.Enabled)
              End Sub)
     End Sub
 

@@ -4,6 +4,9 @@
 Module LoadfilesModule
 
     Public utln As Integer = 1275
+    ' record lengths of MuSetup.fil and AllSetup.fil, as in UtilModule
+    Public compsetupln As Integer = 2048
+    Public SUln As Integer = 1536
     Public Utilfile0 As Utilfil
     ' same layout as Utilfil in UtilModule
     Public Structure Utilfil
@@ -103,9 +106,12 @@ Module LoadfilesModule
         FileClose(1)
     End Sub
 
-    ' company folder with an empty catnames.fil (what LoadNetPath looks for)
+    ' company folder with an empty catnames.fil (what LoadNetPath looks for) and the shared setup
+    ' files that the menu copies and reads, MuSetup.fil and AllSetup.fil, one record of spaces each
     Sub makeCompany(ByVal pathnew As String)
         Directory.CreateDirectory(pathnew)
         If Not File.Exists(pathnew & "catnames.fil") Then File.Create(pathnew & "catnames.fil").Close()
+        If Not File.Exists(pathnew & "MuSetup.fil") Then File.WriteAllText(pathnew & "MuSetup.fil", Space(compsetupln))
+        If Not File.Exists(pathnew & "AllSetup.fil") Then File.WriteAllText(pathnew & "AllSetup.fil", Space(SUln))
     End Sub
 End Module
