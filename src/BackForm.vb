@@ -509,6 +509,13 @@ Partial Public Class BackForm
         If Val(CompSetup0.backcopys0) > 0 Then copysBox.Text = Trim(CompSetup0.backcopys0)
         If IsDate(Trim(CompSetup0.BackTime0)) Then DateTimePicker1.Text = Trim(CompSetup0.BackTime0)
         PathLabel.Text = Trim(pinSetup0.cloudDrive0)
+        ' the company boxes from Util.fil's names, as a company switch sets them
+        Dim names() As String = {Utilfile0.Bname10, Utilfile0.Bname20, Utilfile0.Bname30, Utilfile0.Bname40, Utilfile0.Bname50, Utilfile0.Bname60, Utilfile0.Bname70, Utilfile0.Bname80, Utilfile0.Bname90, Utilfile0.Bname100}
+        Dim boxes() As CheckBox = {CoCk1, CoCk2, CoCk3, CoCk4, CoCk5, CoCk6, CoCk7, CoCk8, CoCk9, CoCk10}
+        For I = 0 To 9
+            boxes(I).Enabled = Trim(names(I)) <> ""
+            If boxes(I).Enabled Then boxes(I).Text = Trim(names(I))
+        Next
         If autobkCk.Checked Then
             timeLabel.Text = Trim(CompSetup0.BackTime0)
         Else
@@ -602,6 +609,7 @@ Partial Public Class BackForm
         Return newest
     End Function
     Private Sub restoreBut_Click(sender As Object, e As EventArgs)
+        drivelistBox_SelectedIndexChanged(Nothing, Nothing)
         If MsgBox("Restore " & bizName & " from its newest backup in " & topath & " ?" & vbCr & "The files in " & NetPath & " will be replaced.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Restore") = MsgBoxResult.No Then Exit Sub
         Rub = restoresub()
         If Rub = "" Then

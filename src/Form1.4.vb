@@ -12,7 +12,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         Rub = BCaseF(InputBox(" Type in Sales Person's Name in < 14 characters ", "Change Sales person", User0(H + 1).username0))
-        If Rub <> "" Then
+        If Trim(Rub) <> "" Then
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0))
             User0(H + 1).userEmail0 = Rub
@@ -293,7 +293,7 @@ Partial Public Class Form1
         Form2.TransparencyKey = Color.LightSlateGray
     End Sub
 
-    Private Sub Panel2_DoubleClick(sender As Object, e As EventArgs) Handles Panel2.DoubleClick
+    Private Sub Panel2_DoubleClick(sender As Object, e As EventArgs) Handles Panel2.DoubleClick, swapBut.Click
         MainPanel.Visible = False
         swapPanel.Visible = True
         swapPanel.BringToFront()

@@ -370,6 +370,7 @@ Partial Class Form1
         '
         'pathlabel
         '
+        Me.pathlabel.AutoSize = True
         Me.pathlabel.Location = New System.Drawing.Point(72, 52)
         Me.pathlabel.Name = "pathlabel"
         Me.pathlabel.Size = New System.Drawing.Size(290, 13)
@@ -484,6 +485,7 @@ Partial Class Form1
         Me.LoginBut.TabIndex = 16
         Me.LoginBut.Tag = "Click to log in"
         Me.LoginBut.Text = "Login"
+        Me.LoginBut.Visible = False
         Me.LoginBut.UseVisualStyleBackColor = True
         '
         'Panel7
@@ -1371,6 +1373,7 @@ Partial Class Form1
         Me.HelpBox.Size = New System.Drawing.Size(440, 16)
         Me.HelpBox.TabIndex = 1
         Me.HelpBox.Text = " "
+        Me.HelpBox.UseMnemonic = False
         '
         'VersionLabel
         '

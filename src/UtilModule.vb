@@ -489,6 +489,7 @@ Module UtilModule
     Public tempalarmrec0 As alarmRec
     Public alarmEndi As Integer
     Public alarmrecnum As Integer
+    Public alarmshown As String = ""
     Public Structure alarmRec
         <VBFixedString(10)> Public Recnum0 As String
         <VBFixedString(10)> Public diarynum0 As String
@@ -626,7 +627,9 @@ l0:         'for record locking
     ''' </summary>
     Public Sub alarmcall()
         Rub = alarmlist()
-        If Rub <> "" Then MsgBox(Rub, MsgBoxStyle.Information + MsgBoxStyle.SystemModal, "DIARY ALARMS")
+        ' the list shown last time is not shown again, as each showing of the menu calls this
+        If Rub <> "" And Rub <> alarmshown Then MsgBox(Rub, MsgBoxStyle.Information + MsgBoxStyle.SystemModal, "DIARY ALARMS")
+        alarmshown = Rub
     End Sub
     ''' <summary>
     ''' The due alarms of alarm.fil (written by the diary), one time, name, phone and description each.

@@ -11,7 +11,7 @@ Public Class memoForm
         End If
         If Val(CompSetup0.memotop0) + Me.Height > Screen.FromControl(Me).WorkingArea.Size.Height Then
             CompSetup0.memotop0 = "0"
-            saveone("MuSetup" + computer + ".fil", 1, 0, 7, compsetupln)
+            saveone("MuSetup" + computer + ".fil", 0, 1, 7, compsetupln)
         End If
 
         Me.Left = CInt(Val(CompSetup0.memoleft0))

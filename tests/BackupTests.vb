@@ -135,6 +135,10 @@ Public Class BackupTests
                  Fire(b.Backfolderlist, "SelectionChangeCommitted")
                  Fire(b.sign4Ck, "Click")
                  Fire(b.texitbut, "Click")
+                 ' opened again in the same run: the boxes still name the companies
+                 Fire(f.Backup, "Click")
+                 Assert.Equal({"Main Company", "Second Company", "Company 3"}, {App.BackForm.CoCk1.Text, App.BackForm.CoCk2.Text, App.BackForm.CoCk3.Text})
+                 Assert.False(App.BackForm.CoCk3.Enabled)
                  f = w.Restart()
                  Fire(f.Backup, "Click")
                  b = App.BackForm

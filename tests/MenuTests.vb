@@ -183,6 +183,11 @@ Public Class MenuTests
                  Assert.Equal("03 - Ann Lee", Trim(c.Items(2)))
                  Dim rec = Mid(File.ReadAllText(memoPath & "UserName6.fil"), 2 * Userln + 1, Userln)
                  Assert.StartsWith("03Ann Lee       Ann@shop.Example", rec)
+                 ' Cancel keeps the name and email
+                 Answers.Enqueue("Cancel")
+                 Fire(f.UserChangeBut, "Click")
+                 Assert.Equal(rec, Mid(File.ReadAllText(memoPath & "UserName6.fil"), 2 * Userln + 1, Userln))
+                 Assert.Equal("03 - Ann Lee", Trim(c.Items(2)))
                  Fire(c, "KeyDown", New KeyEventArgs(Keys.Space))
                  c.SelectedIndex = 0
                  Fire(c, "KeyDown", New KeyEventArgs(Keys.A))

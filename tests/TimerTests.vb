@@ -63,4 +63,14 @@ Public Class TimerTests
                  Assert.DoesNotContain("Tomorrow", Seen(0))
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AlarmsDueAtTheStartShowOnce()
+        OnUI(Sub()
+                 Dim w As New World()
+                 Alarm(w.Company1 & "alarm.fil", 1, Now.AddMinutes(-5), "  ", "Early Call")
+                 w.Start()
+                 Assert.Equal(1, SeenCount("DIARY ALARMS"))
+             End Sub)
+    End Sub
 End Class

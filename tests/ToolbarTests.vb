@@ -5,7 +5,7 @@ Public Class ToolbarTests
                  Dim w As New World()
                  Fire(w.Start().Tminbut, "Click")
                  Dim t = App.Form2
-                 Dim progs = {"diary.exe", "phone.exe", "invoice.exe", "stock.exe", "order.exe", "ledger.exe", "Point.exe", "creditors.exe", "designer.exe", "MemoMail.exe"}
+                 Dim progs = {"diary.exe", "phone.exe", "invoice.exe", "stock.exe", "order.exe", "ledger.exe", "point.exe", "creditors.exe", "designer.exe", "MemoMail.exe"}
                  For Each p In progs : w.Program(p) : Next
                  For Each b In {t.DiaryBut, t.PhoneBut, t.InvoiceBut, t.StockBut, t.OrderBut, t.LedgerBut, t.SaleBut, t.CreditBut, t.DesignBut, t.memoBut}
                      Fire(b, "Click")

@@ -53,7 +53,7 @@ Public Class World
         App.PasswordForm = Nothing : App.docmanform = Nothing
         loadpro = 0 : loadheadfile = 0 : showdaysleft = 0 : skiptag = 0 : CheckExit = 0
         backstart = 0 : doneback = 0 : password = 0 : chekCnt = 0 : J = 0 : d = ""
-        emailordertag = 0 : Emailanytag = 0 : message1 = "" : contact = 0 : usernum = 0
+        emailordertag = 0 : Emailanytag = 0 : message1 = "" : contact = 0 : usernum = 0 : alarmshown = ""
         pinSetup0 = Nothing : CompSetup0 = Nothing
     End Sub
 
