@@ -371,7 +371,7 @@ Partial Class Form1
         'pathlabel
         '
         Me.pathlabel.AutoSize = True
-        Me.pathlabel.Location = New System.Drawing.Point(72, 52)
+        Me.pathlabel.Location = New System.Drawing.Point(78, 52)
         Me.pathlabel.Name = "pathlabel"
         Me.pathlabel.Size = New System.Drawing.Size(290, 13)
         Me.pathlabel.TabIndex = 4
