@@ -510,7 +510,7 @@ Partial Public Class BackForm
         If IsDate(Trim(CompSetup0.BackTime0)) Then DateTimePicker1.Text = Trim(CompSetup0.BackTime0)
         PathLabel.Text = Trim(pinSetup0.cloudDrive0)
         ' the company boxes from Util.fil's names, as a company switch sets them
-        Dim names() As String = {Utilfile0.Bname10, Utilfile0.Bname20, Utilfile0.Bname30, Utilfile0.Bname40, Utilfile0.Bname50, Utilfile0.Bname60, Utilfile0.Bname70, Utilfile0.Bname80, Utilfile0.Bname90, Utilfile0.Bname100}
+        Dim names() As String = companyNames()
         Dim boxes() As CheckBox = {CoCk1, CoCk2, CoCk3, CoCk4, CoCk5, CoCk6, CoCk7, CoCk8, CoCk9, CoCk10}
         For I = 0 To 9
             boxes(I).Enabled = Trim(names(I)) <> ""
@@ -619,12 +619,18 @@ Partial Public Class BackForm
         End If
     End Sub
     ''' <summary>
+    ''' The names of companies 1 to 10 in Util.fil's record.
+    ''' </summary>
+    Private Function companyNames() As String()
+        Return {Utilfile0.Bname10, Utilfile0.Bname20, Utilfile0.Bname30, Utilfile0.Bname40, Utilfile0.Bname50, Utilfile0.Bname60, Utilfile0.Bname70, Utilfile0.Bname80, Utilfile0.Bname90, Utilfile0.Bname100}
+    End Function
+    ''' <summary>
     ''' The accountant's copy: ledger.exe and Util.fil with every named company's data folder.
     ''' </summary>
     Private Sub AcctBut_Click(sender As Object, e As EventArgs)
         drivelistBox_SelectedIndexChanged(Nothing, Nothing)
         loadNoPath("Util.fil", 0, 1, 2, utln)
-        Dim names() As String = {Utilfile0.Bname10, Utilfile0.Bname20, Utilfile0.Bname30, Utilfile0.Bname40, Utilfile0.Bname50, Utilfile0.Bname60, Utilfile0.Bname70, Utilfile0.Bname80, Utilfile0.Bname90, Utilfile0.Bname100}
+        Dim names() As String = companyNames()
         Dim paths() As String = {Utilfile0.Bpath10, Utilfile0.Bpath20, Utilfile0.Bpath30, Utilfile0.Bpath40, Utilfile0.Bpath50, Utilfile0.Bpath60, Utilfile0.Bpath70, Utilfile0.Bpath80, Utilfile0.Bpath90, Utilfile0.Bpath100}
         Dim acct As String = topath & "\ACCOUNTANT"
         Try
