@@ -34,7 +34,7 @@ Partial Public Class BackForm
         If backstart = 1 And CompSetup0.BackAuto0 = "1" Then
             backstart = 0
             Application.DoEvents()
-            saveNoPath("Util.fil", 0, 1, 2, utln)
+            loadNoPath("Util.fil", 0, 1, 2, utln)
             PasswordForm.unlockck.Visible = True
             ' Each company backs up only if it is ticked and has a name. backFrom must be set
             ' before each autoBackup call, because that call reads it.
@@ -277,8 +277,9 @@ Partial Public Class BackForm
                 If AllCk.Checked = False Then
                     AllCk.Checked = True
                 Else
-                    AllCk.Checked = True
+                    AllCk.Checked = False
                 End If
+                Exit Sub
             End If
         End If
         ' Ticking All forces every data type on and locks the panel. Unticking only unlocks it and

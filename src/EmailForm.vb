@@ -280,7 +280,7 @@ Public Class EmailForm
 
             redone = 1
             If MsgBox("1-" & token & e.Error.ToString _
-                & vbCr & vbCr & "PLEASE RETRY IN WHILE OR CHECK WEB CONNECTION" & vbCr & "PRESS OK TO RESEND", MsgBoxStyle.Critical Or MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then
+                & vbCr & vbCr & "PLEASE RETRY IN WHILE OR CHECK WEB CONNECTION" & vbCr & "PRESS OK TO RESEND", MsgBoxStyle.Critical Or MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then
 
                 redone = 0
             End If
@@ -562,8 +562,11 @@ Public Class EmailForm
 
         End If
 
-        SendOutlookEmail("<html>" & Trim(fnam) & "<BR>" & tempHTMLMessage, ToTxt.Text, SubjectTxt.Text, temp)
-        ' The form then closes with DialogResult Cancel, like the Cancel button.
+        If SendOutlookEmail("<html>" & Trim(fnam) & "<BR>" & tempHTMLMessage, ToTxt.Text, SubjectTxt.Text, temp) <> EmailModError.None Then
+            MsgBox("Outlook could not take the Email", MsgBoxStyle.Critical, "EMAIL ERROR")
+            Exit Sub
+        End If
+        ' Once Outlook has the message, the form closes with DialogResult Cancel, like the Cancel button.
         Cancelbut_Click(sender, e)
 
 
@@ -827,10 +830,13 @@ Public Class EmailForm
                             ' The text is upper-cased first, so tag searches ignore case and names
                             ' and addresses come out in capitals.
                             fileReader = UCase(My.Computer.FileSystem.ReadAllText(filename))
+                            email = ""
                             If fileReader.Contains("@") Then
                                 ' Walks the email address elements until one contains PREFERRED,
-                                ' and that element supplies the address.
+                                ' and that element supplies the address; with none marked, the last one does.
+                                filename = ""
                                 Do
+                                    If fileReader.IndexOf("<C:EMAILADDRESS C:ELEMENTID", endex) < 0 Then Exit Do
                                     endex = fileReader.IndexOf("<C:EMAILADDRESS C:ELEMENTID", endex) 'find email address entry
                                     fsta = fileReader.IndexOf("</C:EMAILADDRESS>", endex + 4)
                                     filename = fileReader.Substring(endex, fsta - endex)
@@ -841,9 +847,11 @@ Public Class EmailForm
                                 ' The address is the text between the last ">" before "@" and the
                                 ' next "<" after it.
                                 at1 = filename.IndexOf("@")
-                                endex = filename.Substring(0, at1).LastIndexOf(">")
-                                fsta = filename.IndexOf("<", at1)
-                                email = filename.Substring(endex + 1, fsta - (endex + 1))
+                                If at1 >= 0 Then
+                                    endex = filename.Substring(0, at1).LastIndexOf(">")
+                                    fsta = filename.IndexOf("<", at1)
+                                    email = filename.Substring(endex + 1, fsta - (endex + 1))
+                                End If
                             End If
                             endex = fileReader.IndexOf("<C:FORMATTEDNAME", endex)
                             fsta = fileReader.IndexOf("</C:FORMATTEDNAME>", endex + 5)
@@ -940,11 +948,11 @@ Public Class EmailForm
                 ' InputBox returns "" on Cancel, which leaves name and email unchanged. The record
                 ' is still saved and the list rebuilt.
                 Rub = BCaseF(InputBox(" Type in Sales Person's Name in 14 characters ", "Change Sales person", User0(num).username0))
-                If Rub <> "" Then
+                If Trim(Rub) <> "" Then
                     User0(num).username0 = Rub
                     contactaray0(contact).name0 = User0(num).username0
                     Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(num).userEmail0))
-                    User0(num).userEmail0 = Rub
+                    If Trim(Rub) <> "" Then User0(num).userEmail0 = Rub
                     contactaray0(contact).email0 = User0(num).userEmail0
 
                 End If
@@ -1083,7 +1091,7 @@ Public Class EmailForm
         If Trim(attach) <> "" Then Subject = Subject & "  Attachment - " & attach
         ' Process.Start opens the mailto URI with the default mail program. A failure jumps to l0
         ' and shows the URI.
-        Rub = "mailto:" & Trim(too) & "?subject=" & Chr(34) & Subject & Chr(34) & "&body=" & Chr(34) & body & Chr(34)
+        Rub = "mailto:" & Trim(too) & "?subject=" & Uri.EscapeDataString(Subject) & "&body=" & Uri.EscapeDataString(body)
         On Error GoTo l0
         Dim p As New Process
         p.StartInfo.FileName = Trim(Rub)

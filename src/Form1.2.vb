@@ -46,6 +46,7 @@ Partial Public Class Form1
             computer = Trim(InputBox("Give your Computer a number from 1 to 99 each computer must have a different number", "COMPUTER NUMBER", Str(Second(Now))))
             ' The field holds two characters: "7" is stored as "7 " and "123" as "12".
             Utilfile0.ComputerNum0 = Mid(Trim(computer) & "  ", 1, 2)
+            computer = Trim(Utilfile0.ComputerNum0)
             saveNoPath("Util.fil", 0, 1, 2, utln)
         End If
 

@@ -15,7 +15,7 @@ Partial Public Class Form1
         If Trim(Rub) <> "" Then
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0))
-            User0(H + 1).userEmail0 = Rub
+            If Trim(Rub) <> "" Then User0(H + 1).userEmail0 = Rub
             salesCombo.Items(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
 
         End If
@@ -83,6 +83,7 @@ Partial Public Class Form1
 
     Private Sub salesCombo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles salesCombo.Leave
         H = salesCombo.SelectedIndex
+        If H = -1 Then Exit Sub
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         pinSetup0.user0 = Format(Val(User0(H + 1).userNum0), "00")
         saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
@@ -110,6 +111,7 @@ Partial Public Class Form1
         If Val(computer) > 0 Then
 
             Utilfile0.ComputerNum0 = Mid(Trim(computer) & "  ", 1, 2)
+            computer = Trim(Utilfile0.ComputerNum0)
             saveNoPath("Util.fil", 0, 1, 2, utln)
             computerBox.Text = computer
         Else

@@ -564,7 +564,7 @@ l0:
         Dim maxi As Integer = 1
         Dim stream As System.IO.FileStream = New System.IO.FileStream(openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
         maxi = Val(stream.Length) / ln
-        ReDim diaryArray0(50) 'starts at 1 sets the first record number to 1 and starts diaryArray0(1)
+        ReDim diaryArray0(maxi) 'starts at 1 sets the first record number to 1 and starts diaryArray0(1)
 
         Dim fsr As StreamReader = New System.IO.StreamReader(stream)
         Dim block(ln) As Char
@@ -1255,7 +1255,9 @@ nexts:
                     message = message & Mid(Rub, I, 1)
                 End If
             Next
-            EmailForm.SendOutlookEmail("<html>" & Trim(message) & "<BR>", EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+            If EmailForm.SendOutlookEmail("<html>" & Trim(message) & "<BR>", EmailForm.To, EmailForm.Subject, EmailForm.Attachments) <> EmailForm.EmailModError.None Then
+                MsgBox("Outlook could not take the Email", MsgBoxStyle.Critical, "EMAIL ERROR")
+            End If
         End If
         '/////////////////////////////////////////
         Form1.SendPanel.Visible = False

@@ -57,7 +57,7 @@ Partial Public Class orderForm
     End Sub
 
     Private Sub ccBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles ccBox4.KeyUp, ccBox3.KeyUp, ccBox2.KeyUp, ccBox1.KeyUp
-        If Len(Trim(sender.text.ToString())) = 4 Then
+        If Len(Trim(sender.text.ToString())) = 4 And ((e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) Or (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9)) Then
             myBase.SelectNextControl(sender, True, True, True, True)
         End If
     End Sub
@@ -260,6 +260,7 @@ Partial Public Class orderForm
         If e.KeyData = Keys.Right Then Return
         If e.KeyData = Keys.Back Then Return
         If e.KeyData = Keys.Delete Then Return
+        If sender Is OtherPrice And (e.KeyData = Keys.OemPeriod Or e.KeyData = Keys.Decimal) Then Return
 
         If e.KeyValue < 48 Or e.KeyValue > 57 Then
             If e.KeyValue < 96 Or e.KeyValue > 105 Then

@@ -41,7 +41,13 @@ Public Class BackupTests
                  Dim w As New World(2)
                  Try
                      Dim f = Start(w, "1")
+                     ' a company renamed on disk since the start keeps its new name
+                     Dim known = Utilfile0
+                     Utilfile0.Bname20 = "Renamed Company" : saveNoPath("Util.fil", 0, 1, 2, utln)
+                     Utilfile0 = known
                      Fire(f.mainTimer, "Tick")
+                     loadNoPath("Util.fil", 0, 1, 2, utln)
+                     Assert.Equal("Renamed Company", Trim(Utilfile0.Bname20))
                      Assert.Single(Copies(w.Company1))
                      Assert.Empty(Copies(w.Company2))
                      Assert.True(File.Exists("/BIZZBACK/VelravanCynefenAOE/" & Path.GetFileName(w.Company1.TrimEnd("\"c)) & "/" & Copies(w.Company1)(0) & "/ledger.fil"))

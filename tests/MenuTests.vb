@@ -188,6 +188,10 @@ Public Class MenuTests
                  Fire(f.UserChangeBut, "Click")
                  Assert.Equal(rec, Mid(File.ReadAllText(memoPath & "UserName6.fil"), 2 * Userln + 1, Userln))
                  Assert.Equal("03 - Ann Lee", Trim(c.Items(2)))
+                 ' a new name, then Cancel on the email box, keeps the email
+                 Answers.Enqueue("ann b") : Answers.Enqueue("Cancel")
+                 Fire(f.UserChangeBut, "Click")
+                 Assert.StartsWith("03Ann B         Ann@shop.Example", Mid(File.ReadAllText(memoPath & "UserName6.fil"), 2 * Userln + 1, Userln))
                  Fire(c, "KeyDown", New KeyEventArgs(Keys.Space))
                  c.SelectedIndex = 0
                  Fire(c, "KeyDown", New KeyEventArgs(Keys.A))

@@ -10,11 +10,12 @@ Public Class OrderTests
         OnUI(Sub()
                  Dim w As New World()
                  Dim f = w.Start()
-                 Dim total As String = "", panels As String = "", subject As String = "", body As String = ""
+                 Dim total As String = "", panels As String = "", subject As String = "", body As String = "", dot As New KeyEventArgs(Keys.OemPeriod)
                  Answers.Enqueue(New Action(Of Form)(Sub(m)
                                                          Dim o = App.orderForm
                                                          o.Qty1.Text = "2" : o.Qty3.Text = "1"
                                                          o.OtherDes.Text = "Extra" : o.OtherPrice.Text = "15" : o.OtherQut.Text = "3"
+                                                         Fire(o.OtherPrice, "KeyDown", dot)
                                                          total = o.Totalbox.Text
                                                          Buyer(o)
                                                          Press(o, "Purchase by Credit Card")
@@ -30,6 +31,7 @@ Public Class OrderTests
                                                      End Sub))
                  Fire(f.PurchaseBut, "Click")
                  Assert.Equal(Format(1415D, "C"), total)
+                 Assert.False(dot.SuppressKeyPress, "the price box takes cents")
                  Assert.Equal("False/True", panels)
                  Assert.Equal("GarroNex ORDER From Acme Tools", subject)
                  Assert.Contains(" Serial No. = TRIAL", body)

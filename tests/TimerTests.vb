@@ -54,6 +54,10 @@ Public Class TimerTests
                  Alarm(w.Company1 & "alarm.fil", 2, due, "01", "My Call")
                  Alarm(w.Company1 & "alarm.fil", 3, due, "02", "Other Call")
                  Alarm(w.Company1 & "alarm.fil", 4, Now.AddDays(1), "  ", "Tomorrow Call")
+                 ' more than fifty due alarms: the last one still shows
+                 For rc As Integer = 5 To 56
+                     Alarm(w.Company1 & "alarm.fil", rc, due, If(rc = 56, "01", "02"), If(rc = 56, "Late Call", "Other Call"))
+                 Next
                  f.Hide()
                  f.Show()
                  Assert.Single(Seen)
@@ -61,6 +65,7 @@ Public Class TimerTests
                  Assert.Contains("My Call  555 012" & vbCr & "About My Call", Seen(0))
                  Assert.DoesNotContain("Other Call", Seen(0))
                  Assert.DoesNotContain("Tomorrow", Seen(0))
+                 Assert.Contains("Late Call", Seen(0))
              End Sub)
     End Sub
 
