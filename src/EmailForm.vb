@@ -836,8 +836,9 @@ Public Class EmailForm
                                 ' and that element supplies the address; with none marked, the last one does.
                                 filename = ""
                                 Do
-                                    If fileReader.IndexOf("<C:EMAILADDRESS C:ELEMENTID", endex) < 0 Then Exit Do
-                                    endex = fileReader.IndexOf("<C:EMAILADDRESS C:ELEMENTID", endex) 'find email address entry
+                                    at1 = fileReader.IndexOf("<C:EMAILADDRESS C:ELEMENTID", endex) 'find email address entry
+                                    If at1 < 0 Then Exit Do
+                                    endex = at1
                                     fsta = fileReader.IndexOf("</C:EMAILADDRESS>", endex + 4)
                                     filename = fileReader.Substring(endex, fsta - endex)
                                     If filename.Contains("PREFERRED") Then Exit Do
