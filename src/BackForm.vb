@@ -23,7 +23,7 @@ Partial Public Class BackForm
         AddHandler drivelistBox.MouseEnter, AddressOf drivelistBox_SelectedIndexChanged
     End Sub
 
-    Private Shared Function GetGetInfo() As DriveInfo()
+    Private Shared Function GetDrives() As DriveInfo()
         Return DriveInfo.GetDrives()
     End Function
     ''' <summary>
@@ -487,7 +487,7 @@ Partial Public Class BackForm
         Backfolderlist.SelectedIndex = CInt(Val(AllSetup0.backupFold0))
         drivelistBox.Items.Clear()
         driveindex = 0
-        For Each info In GetGetInfo()
+        For Each info In GetDrives()
             drivelistBox.Items.Add(info.Name)
             If Mid(info.Name, 1, 2) = Trim(CompSetup0.BackDrive0) Then driveindex = drivelistBox.Items.Count - 1
         Next

@@ -11,7 +11,7 @@ Public Class EmailForm
     Public contactaray0() As contactrec
     Public Host, From, [To], Subject, Message, HTMLMessage As String
     Public Attachments() As String
-    Private HMTLRendererObj As WebBrowser = Nothing
+    Private HTMLRendererObj As WebBrowser = Nothing
 
 
     Private Sub EmailForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -29,10 +29,10 @@ Public Class EmailForm
     Private Sub EmailForm_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         Me.Text = CurDir() & "\" & "BW Main Menu"
         If Me.Visible = False Then
-            If HMTLRendererObj IsNot Nothing Then
-                Me.Controls.Remove(HMTLRendererObj)
-                HMTLRendererObj.Dispose()
-                HMTLRendererObj = Nothing
+            If HTMLRendererObj IsNot Nothing Then
+                Me.Controls.Remove(HTMLRendererObj)
+                HTMLRendererObj.Dispose()
+                HTMLRendererObj = Nothing
             End If
             Exit Sub
         End If
@@ -59,29 +59,29 @@ Public Class EmailForm
         HostnameTxt.Text = Host
         SubjectTxt.Text = Subject
         MessageTxt.Text = Message
-        HMTLRendererObj = New WebBrowser
-        HMTLRendererObj.AllowNavigation = False
-        HMTLRendererObj.AllowWebBrowserDrop = False
-        HMTLRendererObj.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right
-        HMTLRendererObj.IsWebBrowserContextMenuEnabled = False
-        HMTLRendererObj.Location = New System.Drawing.Point(10, 230)
-        HMTLRendererObj.Name = "HMTLRendererObj"
-        HMTLRendererObj.ScriptErrorsSuppressed = True
-        HMTLRendererObj.Size = New System.Drawing.Size(700, 300)
-        HMTLRendererObj.TabIndex = 19
-        HMTLRendererObj.WebBrowserShortcutsEnabled = False
+        HTMLRendererObj = New WebBrowser
+        HTMLRendererObj.AllowNavigation = False
+        HTMLRendererObj.AllowWebBrowserDrop = False
+        HTMLRendererObj.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right
+        HTMLRendererObj.IsWebBrowserContextMenuEnabled = False
+        HTMLRendererObj.Location = New System.Drawing.Point(10, 230)
+        HTMLRendererObj.Name = "HTMLRendererObj"
+        HTMLRendererObj.ScriptErrorsSuppressed = True
+        HTMLRendererObj.Size = New System.Drawing.Size(700, 300)
+        HTMLRendererObj.TabIndex = 19
+        HTMLRendererObj.WebBrowserShortcutsEnabled = False
 
-        HMTLRendererObj.DocumentText = HTMLMessage
+        HTMLRendererObj.DocumentText = HTMLMessage
 
 
-        Me.Controls.Add(HMTLRendererObj)
+        Me.Controls.Add(HTMLRendererObj)
 
         Attachlst.Items.Clear()
         If Attachments IsNot Nothing Then Attachlst.Items.AddRange(Attachments)
         ' With no HTML, the message box stretches over the browser area. With browser Top 230 and
         ' Height 300 and MessageTxt Top 143, the height is 230 - 143 + 300 = 387.
         If Trim(HTMLMessage) = "" Then
-            MessageTxt.Height = HMTLRendererObj.Top - MessageTxt.Top + HMTLRendererObj.Height
+            MessageTxt.Height = HTMLRendererObj.Top - MessageTxt.Top + HTMLRendererObj.Height
         Else
             MessageTxt.Height = 81
         End If
@@ -583,10 +583,10 @@ Public Class EmailForm
         End If
     End Sub
 
-    Private Sub HMTLRendererObj_ClientSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HTMLRendererObj_ClientSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If Trim(HTMLMessage) = "" Then
-            MessageTxt.Height = HMTLRendererObj.Top - MessageTxt.Top + HMTLRendererObj.Height
+            MessageTxt.Height = HTMLRendererObj.Top - MessageTxt.Top + HTMLRendererObj.Height
         Else
             MessageTxt.Height = 81
         End If
@@ -643,7 +643,7 @@ Public Class EmailForm
     ''' </summary>
     Private Sub EmailForm_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         If Trim(HTMLMessage) = "" Then
-            MessageTxt.Height = HMTLRendererObj.Top - MessageTxt.Top + HMTLRendererObj.Height
+            MessageTxt.Height = HTMLRendererObj.Top - MessageTxt.Top + HTMLRendererObj.Height
         Else
             MessageTxt.Height = 81
         End If
@@ -994,7 +994,7 @@ Public Class EmailForm
 
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles docbut.Click
+    Private Sub docbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles docbut.Click
         docmanform.returnform = 1
         docmanform.Show()
         DropLabel.Visible = False

@@ -268,7 +268,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles dessignbut2.Click
+    Private Sub dessignbut2_Click(sender As Object, e As EventArgs) Handles dessignbut2.Click
         LOADHEAD()
         MainBut.Top = 0
         swapPanel.Visible = False
@@ -280,12 +280,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox1_MouseEnter(sender As Object, e As EventArgs) Handles Label7.MouseHover
+    Private Sub Label7_MouseHover(sender As Object, e As EventArgs) Handles Label7.MouseHover
         HelpBox.Text = sender.tag
         Panel10.Visible = True
     End Sub
 
-    Private Sub PictureBox1_MouseLeave(sender As Object, e As EventArgs) Handles Label7.MouseLeave
+    Private Sub Label7_MouseLeave(sender As Object, e As EventArgs) Handles Label7.MouseLeave
         Panel10.Visible = False
 
     End Sub

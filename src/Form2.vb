@@ -53,7 +53,7 @@ Public Class Form2
         Timerhide.Enabled = True
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timerhide.Tick
+    Private Sub Timerhide_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timerhide.Tick
         ' Only a setting of exactly 1 keeps the toolbar open; any other value, including
         ' non-numeric text, lets it hide.
         If Val(pinSetup0.autohideoff0) <> 1 Then
@@ -99,12 +99,12 @@ Public Class Form2
 
     End Sub
 
-    Private Sub PathLabel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackPanel.MouseDown
+    Private Sub BackPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackPanel.MouseDown
         ' A non-zero Xpos marks a drag in progress, so a press at X = 0 does not start one.
         Xpos = e.X
     End Sub
     'Saves the menu left position to setup file
-    Private Sub PathLabel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackPanel.MouseUp
+    Private Sub BackPanel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackPanel.MouseUp
         Xpos = 0
         helpbox.Text = ""
         CompSetup0.leftToolbar0 = Me.Left.ToString
@@ -123,7 +123,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub PathLabel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackPanel.MouseMove
+    Private Sub BackPanel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackPanel.MouseMove
         If Xpos > 0 Then
 
             ' The 3-pixel dead zone stops jitter, and each move event shifts the form by 4 pixels.

@@ -62,7 +62,7 @@ Partial Public Class orderForm
         End If
     End Sub
 
-    Private Sub TextBox5_TextChanged(sender As System.Object, e As System.EventArgs) Handles monBox.TextChanged
+    Private Sub monBox_TextChanged(sender As System.Object, e As System.EventArgs) Handles monBox.TextChanged
         If Len(Trim(sender.text.ToString())) = 2 Then
             myBase.SelectNextControl(sender, True, True, True, True)
         End If
