@@ -158,27 +158,23 @@ Partial Public Class Form1
         'LINK TO  DOWNLOAD UPDATE
         Dim response As MsgBoxResult
 
-        response = MsgBox("PLEASE CHECK THAT ALL OTHER GARRONEX APPLICATIONS " & vbCr & "ARE CLOSED BEFORE CONTINUING", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, MsgBoxStyle), "Warning")
+        response = MsgBox("PLEASE CHECK THAT ALL OTHER GARRONEX APPLICATIONS " & vbCr & "ARE CLOSED BEFORE CONTINUING", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "Warning")
 
         If response = MsgBoxResult.Cancel Then    ' User chose Cancel.
             Exit Sub
         End If
 
-        Dim answer As Integer
+        Dim answer As MsgBoxResult
 
-        ' Style values add up to 547: AbortRetryIgnore (2) plus OkCancel (1) make 3, which is
-        ' YesNoCancel, plus Question (32) and DefaultButton3 (512). The box therefore shows Yes,
-        ' No and Cancel, with Cancel as the default. The answer is compared with 2 for Cancel, 6
-        ' for Yes and 7 for No.
-        answer = MsgBox("Press YES to Update to the latest version of version 28 " & vbCr & "OR" & vbCr & "Press NO to Load the LATEST GarroNex Version " & vbCr & "*[NOTE if you are not on a support plan the new version must be paid for!]*", CType(MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton3, MsgBoxStyle), "READ FIRST")
-        If answer = 2 Then   ' User chose Cancel.
+        answer = MsgBox("Press YES to Update to the latest version of version 28 " & vbCr & "OR" & vbCr & "Press NO to Load the LATEST GarroNex Version " & vbCr & "*[NOTE if you are not on a support plan the new version must be paid for!]*", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel + MsgBoxStyle.DefaultButton3, "READ FIRST")
+        If answer = MsgBoxResult.Cancel Then   ' User chose Cancel.
             Exit Sub
-        ElseIf answer = 6 Then
+        ElseIf answer = MsgBoxResult.Yes Then
             ' The suite exits after opening the page, matching the warning to close the other
             ' applications.
             loadprogram("https://www.vendor.example/update.html", 1, 0, 0)
             Application.Exit()
-        ElseIf answer = 7 Then
+        ElseIf answer = MsgBoxResult.No Then
             loadprogram("https://www.vendor.example/trial.html", 1, 0, 0)
             Application.Exit()
         End If
@@ -345,7 +341,7 @@ Partial Public Class Form1
             BringToFront()
             If password = 0 Then : Exit Sub : End If
         End If
-        MsgBox("How to Uninstall GarroNex! " & vbCr & vbCr & "To Remove Program files use [Apps (Programs) and Features] in Windows [Control_Panel]." & vbCr & vbCr & "To remove Data files, Delete the GarroNex folder or just the Company folder." & vbCr & " ", CType(MsgBoxStyle.OkOnly, MsgBoxStyle), "Uninstall")
+        MsgBox("How to Uninstall GarroNex! " & vbCr & vbCr & "To Remove Program files use [Apps (Programs) and Features] in Windows [Control_Panel]." & vbCr & vbCr & "To remove Data files, Delete the GarroNex folder or just the Company folder." & vbCr & " ", MsgBoxStyle.OkOnly, "Uninstall")
     End Sub
 
 ''' <summary>
@@ -490,7 +486,7 @@ End Sub
         Dim response As MsgBoxResult
 
 
-        response = MsgBox("PLEASE CHECK THAT ALL OTHER GARRONEX APPLICATIONS " & vbCr & "ARE CLOSED BEFORE CONTINUING", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, MsgBoxStyle), "Warning")
+        response = MsgBox("PLEASE CHECK THAT ALL OTHER GARRONEX APPLICATIONS " & vbCr & "ARE CLOSED BEFORE CONTINUING", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "Warning")
 
         If response = MsgBoxResult.Cancel Then    ' User chose Cancel.
             Exit Sub

@@ -606,7 +606,7 @@ l0:         'for record locking
             Thread.Sleep(1000)
             errcnt = errcnt + 1
             If errcnt = 4 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.OkCancel + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "File locked") = vbRetry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, "File locked") = vbRetry Then
                     errcnt = 0
                     Resume
                 End If
@@ -681,7 +681,7 @@ l0:         'for record locking
             If errcnt = 6 Then
                 If Trim(NetPath) <> "" Then
                     If MsgBox(openname & vbCr & Err.Description & "Error - " & Str(Err.Number()) & vbCr & "Check Network or Step 4 in Company Wizard", _
-                        MsgBoxStyle.OkCancel + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "File locked or Not Found") = vbRetry Then
+                        MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, "File locked or Not Found") = vbRetry Then
                         errcnt = 0
                         Resume
                     End If
@@ -881,7 +881,7 @@ l0:
             Thread.Sleep(1000)
             errcnt = errcnt + 1
             If errcnt = 4 Then
-                If MsgBox(openname & " is  READ ONLY! " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.OkCancel + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is  READ ONLY! " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
                     errcnt = 0
                     Resume
                 End If
@@ -919,7 +919,7 @@ l0:
             Thread.Sleep(1000)
             errcnt = errcnt + 1
             If errcnt = 4 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.OkCancel + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
                     errcnt = 0
                     Resume
                 End If
@@ -953,7 +953,7 @@ l0:
             Thread.Sleep(1000)
             errcnt = errcnt + 1
             If errcnt = 4 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.OkCancel + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
                     errcnt = 0
                     Resume
                 End If
@@ -990,7 +990,7 @@ l0:
             Thread.Sleep(1000)
             errcnt = errcnt + 1
             If errcnt = 4 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.OkCancel + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number()), MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
                     errcnt = 0
                     Resume
                 End If
