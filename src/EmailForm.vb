@@ -1025,7 +1025,7 @@ Public Class EmailForm
             attach = Attachlst.Items.Item(Attachlst.Items.Count - 1).ToString
             MsgBox("The Attachments will need to be dragged and dropped into the email." & Chr(13) & "The Folder will be opened for You." & Chr(13) & attach, MsgBoxStyle.Exclamation, "WARNING ATTACHMENTS")
 
-            Dim ret As Object = Shell("explorer.exe " & NetPath & "documents\computer" & computer & "\", AppWinStyle.NormalFocus)
+            Shell("explorer.exe " & NetPath & "documents\computer" & computer & "\", AppWinStyle.NormalFocus)
 
         End If
 

@@ -330,7 +330,7 @@ Partial Public Class Form1
     Private Sub UninstallBut_Click(sender As Object, e As EventArgs) Handles UninstallBut.Click
 
         ' Val reads non-numeric text as 0, so such a master PIN counts as no PIN.
-        If Val(pinSetup0.pinMaster0).Equals(0) = True Then
+        If Val(pinSetup0.pinMaster0) = 0 Then
             'no password
         Else
             'passwords wanted
@@ -339,7 +339,7 @@ Partial Public Class Form1
             password = 1
             PasswordForm.ShowDialog()
             BringToFront()
-            If password = 0 Then : Exit Sub : End If
+            If password = 0 Then Exit Sub
         End If
         MsgBox("How to Uninstall GarroNex! " & vbCr & vbCr & "To Remove Program files use [Apps (Programs) and Features] in Windows [Control_Panel]." & vbCr & vbCr & "To remove Data files, Delete the GarroNex folder or just the Company folder." & vbCr & " ", MsgBoxStyle.OkOnly, "Uninstall")
     End Sub
@@ -361,31 +361,31 @@ skiptag = 0
 saveNoPath("Util.fil", 0, 1, 2, utln)
 
 'load main company name
-If (Val(Utilfile0.CompanyNum0).Equals(1)) = True Then LoadNetPath(Trim(Utilfile0.Bpath10)) : bizName = LTrim(RTrim(Utilfile0.Bname10))
+If Val(Utilfile0.CompanyNum0) = 1 Then LoadNetPath(Trim(Utilfile0.Bpath10)) : bizName = LTrim(RTrim(Utilfile0.Bname10))
 ' Only slots 1 to 10 exist; any other number leaves NetPath and bizName unchanged.
-If (Val(Utilfile0.CompanyNum0).Equals(2)) = True Then LoadNetPath(Trim(Utilfile0.Bpath20)) : bizName = LTrim(RTrim(Utilfile0.Bname20))
-If (Val(Utilfile0.CompanyNum0).Equals(3)) = True Then LoadNetPath(Trim(Utilfile0.Bpath30)) : bizName = LTrim(RTrim(Utilfile0.Bname30))
-If (Val(Utilfile0.CompanyNum0).Equals(4)) = True Then LoadNetPath(Trim(Utilfile0.Bpath40)) : bizName = LTrim(RTrim(Utilfile0.Bname40))
-If (Val(Utilfile0.CompanyNum0).Equals(5)) = True Then LoadNetPath(Trim(Utilfile0.Bpath50)) : bizName = LTrim(RTrim(Utilfile0.Bname50))
-If (Val(Utilfile0.CompanyNum0).Equals(6)) = True Then LoadNetPath(Trim(Utilfile0.Bpath60)) : bizName = LTrim(RTrim(Utilfile0.Bname60))
-If (Val(Utilfile0.CompanyNum0).Equals(7)) = True Then LoadNetPath(Trim(Utilfile0.Bpath70)) : bizName = LTrim(RTrim(Utilfile0.Bname70))
-If (Val(Utilfile0.CompanyNum0).Equals(8)) = True Then LoadNetPath(Trim(Utilfile0.Bpath80)) : bizName = LTrim(RTrim(Utilfile0.Bname80))
-If (Val(Utilfile0.CompanyNum0).Equals(9)) = True Then LoadNetPath(Trim(Utilfile0.Bpath90)) : bizName = LTrim(RTrim(Utilfile0.Bname90))
-If (Val(Utilfile0.CompanyNum0).Equals(10)) = True Then LoadNetPath(Trim(Utilfile0.Bpath100)) : bizName = LTrim(RTrim(Utilfile0.Bname100))
+If Val(Utilfile0.CompanyNum0) = 2 Then LoadNetPath(Trim(Utilfile0.Bpath20)) : bizName = LTrim(RTrim(Utilfile0.Bname20))
+If Val(Utilfile0.CompanyNum0) = 3 Then LoadNetPath(Trim(Utilfile0.Bpath30)) : bizName = LTrim(RTrim(Utilfile0.Bname30))
+If Val(Utilfile0.CompanyNum0) = 4 Then LoadNetPath(Trim(Utilfile0.Bpath40)) : bizName = LTrim(RTrim(Utilfile0.Bname40))
+If Val(Utilfile0.CompanyNum0) = 5 Then LoadNetPath(Trim(Utilfile0.Bpath50)) : bizName = LTrim(RTrim(Utilfile0.Bname50))
+If Val(Utilfile0.CompanyNum0) = 6 Then LoadNetPath(Trim(Utilfile0.Bpath60)) : bizName = LTrim(RTrim(Utilfile0.Bname60))
+If Val(Utilfile0.CompanyNum0) = 7 Then LoadNetPath(Trim(Utilfile0.Bpath70)) : bizName = LTrim(RTrim(Utilfile0.Bname70))
+If Val(Utilfile0.CompanyNum0) = 8 Then LoadNetPath(Trim(Utilfile0.Bpath80)) : bizName = LTrim(RTrim(Utilfile0.Bname80))
+If Val(Utilfile0.CompanyNum0) = 9 Then LoadNetPath(Trim(Utilfile0.Bpath90)) : bizName = LTrim(RTrim(Utilfile0.Bname90))
+If Val(Utilfile0.CompanyNum0) = 10 Then LoadNetPath(Trim(Utilfile0.Bpath100)) : bizName = LTrim(RTrim(Utilfile0.Bname100))
 
 
 ' The memo path follows memoCompanyNum0, not the company just selected, so it can point at a
 ' different company.
-If (Val(Utilfile0.memoCompanyNum0).Equals(1)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath10))
-If (Val(Utilfile0.memoCompanyNum0).Equals(2)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath20))
-If (Val(Utilfile0.memoCompanyNum0).Equals(3)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath30))
-If (Val(Utilfile0.memoCompanyNum0).Equals(4)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath40))
-If (Val(Utilfile0.memoCompanyNum0).Equals(5)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath50))
-If (Val(Utilfile0.memoCompanyNum0).Equals(6)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath60))
-If (Val(Utilfile0.memoCompanyNum0).Equals(7)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath70))
-If (Val(Utilfile0.memoCompanyNum0).Equals(8)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath80))
-If (Val(Utilfile0.memoCompanyNum0).Equals(9)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath90))
-If (Val(Utilfile0.memoCompanyNum0).Equals(10)) = True Then memoPath = LTrim(RTrim(Utilfile0.Bpath100))
+If Val(Utilfile0.memoCompanyNum0) = 1 Then memoPath = LTrim(RTrim(Utilfile0.Bpath10))
+If Val(Utilfile0.memoCompanyNum0) = 2 Then memoPath = LTrim(RTrim(Utilfile0.Bpath20))
+If Val(Utilfile0.memoCompanyNum0) = 3 Then memoPath = LTrim(RTrim(Utilfile0.Bpath30))
+If Val(Utilfile0.memoCompanyNum0) = 4 Then memoPath = LTrim(RTrim(Utilfile0.Bpath40))
+If Val(Utilfile0.memoCompanyNum0) = 5 Then memoPath = LTrim(RTrim(Utilfile0.Bpath50))
+If Val(Utilfile0.memoCompanyNum0) = 6 Then memoPath = LTrim(RTrim(Utilfile0.Bpath60))
+If Val(Utilfile0.memoCompanyNum0) = 7 Then memoPath = LTrim(RTrim(Utilfile0.Bpath70))
+If Val(Utilfile0.memoCompanyNum0) = 8 Then memoPath = LTrim(RTrim(Utilfile0.Bpath80))
+If Val(Utilfile0.memoCompanyNum0) = 9 Then memoPath = LTrim(RTrim(Utilfile0.Bpath90))
+If Val(Utilfile0.memoCompanyNum0) = 10 Then memoPath = LTrim(RTrim(Utilfile0.Bpath100))
 
 'backup form combo..
 If (LTrim(RTrim(Utilfile0.Bname10)) = "") Then
@@ -470,7 +470,7 @@ End Sub
         PasswordForm.unlockck.Visible = False
         PasswordForm.unlockck.Checked = False
 
-        If Val(pinSetup0.pinUNins0).Equals(0) = True Then
+        If Val(pinSetup0.pinUNins0) = 0 Then
             'no password
         Else
             'passwords wanted
@@ -479,7 +479,7 @@ End Sub
             password = 3
             PasswordForm.ShowDialog()
             BringToFront()
-            If password = 0 Then : Exit Sub : End If
+            If password = 0 Then Exit Sub
         End If
 
 

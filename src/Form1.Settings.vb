@@ -1,8 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Private Sub UserChangeBut_Click(sender As Object, e As EventArgs) Handles UserChangeBut.Click
         H = salesCombo.SelectedIndex
 
@@ -29,8 +27,7 @@ Partial Public Class Form1
     Private Sub salesCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles salesCombo.KeyDown
 
         If e.KeyData = Keys.Enter Then
-            Dim ctrl As Control = sender
-            Me.SelectNextControl(ctrl, True, True, True, True)
+            Me.SelectNextControl(sender, True, True, True, True)
             e.SuppressKeyPress = True
             Exit Sub
         End If
@@ -41,8 +38,7 @@ Partial Public Class Form1
 
         End If
 
-        If e.KeyValue < 48 Or e.KeyValue > 105 Then Exit Sub
-        Dim found As Integer
+        If e.KeyValue < Keys.D0 Or e.KeyValue > Keys.NumPad9 Then Exit Sub
         Dim thisz As String
         Dim x As Integer
         If e.KeyValue > 95 Then
@@ -61,12 +57,10 @@ Partial Public Class Form1
             For I = H + 1 To salesCombo.Items.Count - 1
                 If Strings.Left(Trim(salesCombo.Items(I).ToString) + Space(30), Len(keysfind)) = keysfind Then
                     H = I
-                    found = I
                     Exit For
                 End If
                 If Mid(UCase(Trim(salesCombo.Items(I).ToString)) + Space(30), 6, Len(keysfind)) = keysfind Then
                     H = I
-                    found = I
                     Exit For
                 End If
 

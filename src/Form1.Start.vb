@@ -416,7 +416,6 @@ Partial Public Class Form1
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         ' Do some time-consuming work on this thread.
-        Dim worker As BackgroundWorker = CType(sender, BackgroundWorker)
         EmailForm.Activate()
 
         ' loadprint still holds the value from before the field was forced to "1". If that was not

@@ -28,10 +28,10 @@ Partial Public Class orderForm
 
         Text = CurDir() & "\BW Purchase"
         purchasePanel.Dock = System.Windows.Forms.DockStyle.Fill
-        DDPanel.Top = (16)
-        DDPanel.Left = (13)
-        PayPanel.Left = (230)
-        PayPanel.Top = (123)
+        DDPanel.Top = 16
+        DDPanel.Left = 13
+        PayPanel.Left = 230
+        PayPanel.Top = 123
         DDPanel.Dock = System.Windows.Forms.DockStyle.Top
 
         snbox.Text = Utilfile0.serialNum0
@@ -58,13 +58,13 @@ Partial Public Class orderForm
 
     Private Sub ccBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles ccBox4.KeyUp, ccBox3.KeyUp, ccBox2.KeyUp, ccBox1.KeyUp
         If Len(Trim(sender.text.ToString())) = 4 And ((e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) Or (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9)) Then
-            myBase.SelectNextControl(sender, True, True, True, True)
+            MyBase.SelectNextControl(sender, True, True, True, True)
         End If
     End Sub
 
     Private Sub monBox_TextChanged(sender As System.Object, e As System.EventArgs) Handles monBox.TextChanged
         If Len(Trim(sender.text.ToString())) = 2 Then
-            myBase.SelectNextControl(sender, True, True, True, True)
+            MyBase.SelectNextControl(sender, True, True, True, True)
         End If
     End Sub
 
@@ -248,11 +248,11 @@ Partial Public Class orderForm
 
     Private Sub nBox_KeyDown(sender As Object, e As KeyEventArgs) Handles Qty17.KeyDown, Qty16.KeyDown, Qty15.KeyDown, Qty14.KeyDown, Qty13.KeyDown, Qty4.KeyDown, Qty6.KeyDown, Qty5.KeyDown, Qty12.KeyDown, Qty11.KeyDown, Qty10.KeyDown, Qty9.KeyDown, Qty8.KeyDown, Qty7.KeyDown, Qty3.KeyDown, Qty2.KeyDown, Qty1.KeyDown, Qty19.KeyDown, Qty18.KeyDown, OtherQut.KeyDown, OtherPrice.KeyDown, ccBox1.KeyDown, ccBox2.KeyDown, ccBox3.KeyDown, ccBox4.KeyDown, monBox.KeyDown, yearBox.KeyDown
         If e.KeyData = Keys.Enter Or e.KeyData = Keys.Down Then
-            myBase.SelectNextControl(sender, True, True, True, True)
+            MyBase.SelectNextControl(sender, True, True, True, True)
             e.SuppressKeyPress = True
         End If
         If e.KeyData = Keys.Up Then
-            myBase.SelectNextControl(sender, False, True, True, True)
+            MyBase.SelectNextControl(sender, False, True, True, True)
             e.SuppressKeyPress = True
         End If
 
@@ -262,8 +262,8 @@ Partial Public Class orderForm
         If e.KeyData = Keys.Delete Then Return
         If sender Is OtherPrice And (e.KeyData = Keys.OemPeriod Or e.KeyData = Keys.Decimal) Then Return
 
-        If e.KeyValue < 48 Or e.KeyValue > 57 Then
-            If e.KeyValue < 96 Or e.KeyValue > 105 Then
+        If e.KeyValue < Keys.D0 Or e.KeyValue > Keys.D9 Then
+            If e.KeyValue < Keys.NumPad0 Or e.KeyValue > Keys.NumPad9 Then
                 e.SuppressKeyPress = True
             End If
         End If
@@ -273,11 +273,11 @@ Partial Public Class orderForm
 
     Private Sub tBox_KeyDown(sender As Object, e As KeyEventArgs) Handles nameBox.KeyDown, AddressBox.KeyDown, CityBox.KeyDown, contactbox.KeyDown, PhoneBox.KeyDown, EmailBox.KeyDown, OtherDes.KeyDown, receiptbox.KeyDown, dateBox.KeyDown
         If e.KeyData = Keys.Enter Or e.KeyData = Keys.Down Then
-            myBase.SelectNextControl(sender, True, True, True, True)
+            MyBase.SelectNextControl(sender, True, True, True, True)
             e.SuppressKeyPress = True
         End If
         If e.KeyData = Keys.Up Then
-            myBase.SelectNextControl(sender, False, True, True, True)
+            MyBase.SelectNextControl(sender, False, True, True, True)
             e.SuppressKeyPress = True
         End If
 
