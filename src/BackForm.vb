@@ -484,7 +484,7 @@ Partial Public Class BackForm
     ''' refresh the drive list.
     ''' </summary>
     Private Sub BackForm_Load(sender As Object, e As EventArgs)
-        Backfolderlist.SelectedIndex = CInt(Val(AllSetup0.backupFold0))
+        Backfolderlist.SelectedIndex = Val(AllSetup0.backupFold0)
         drivelistBox.Items.Clear()
         driveindex = 0
         For Each info In GetDrives()

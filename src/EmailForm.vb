@@ -411,7 +411,7 @@ Public Class EmailForm
             Rub = " EMail came back "
             ' A stored port that is 0, blank or non-numeric leaves the SmtpClient on its default
             ' port.
-            If Val(pinSetup0.port0) > 0 Then client.Port = CInt(Val(pinSetup0.port0))
+            If Val(pinSetup0.port0) > 0 Then client.Port = Val(pinSetup0.port0)
             client.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
 
 
@@ -894,7 +894,7 @@ Public Class EmailForm
         If toBoxcombo.SelectedIndex > -1 Then
             ' The last four characters hold the index. An entry ending in 50 spaces and "12" gives
             ' "  12", and Val gives 12. An index of 10000 or more would not fit.
-            contact = CInt(Val(Microsoft.VisualBasic.Strings.Right(toBoxcombo.SelectedItem.ToString(), 4)))
+            contact = Val(Microsoft.VisualBasic.Strings.Right(toBoxcombo.SelectedItem.ToString(), 4))
 
             ' Entry 2 flips GetContacts0, saves it and rebuilds the list. Entries 2 and 3 reopen
             ' the dropdown so another pick can follow.
@@ -944,7 +944,7 @@ Public Class EmailForm
             ' A UserNum0 above 0 marks a staff user from UserName6.fil, while Windows contacts are
             ' stored with "0".
             If Val(contactaray0(contact).UserNum0) > 0 Then
-                num = CInt(Val(contactaray0(contact).UserNum0))
+                num = Val(contactaray0(contact).UserNum0)
                 loadNoPath(memoPath & "UserName6.fil", 0, num, 4, Userln)
                 ' InputBox returns "" on Cancel, which leaves name and email unchanged. The record
                 ' is still saved and the list rebuilt.

@@ -180,9 +180,9 @@ Partial Public Class Form1
 
 
         'company change Varriable skiptag tells update clients link not to act
-        BuzCombo.SelectedIndex = CInt(Val(Utilfile0.CompanyNum0) - 1)
+        BuzCombo.SelectedIndex = Val(Utilfile0.CompanyNum0) - 1
         skiptag = 1
-        Form2.Companycombo.SelectedIndex = CInt(Val(Utilfile0.CompanyNum0) - 1)
+        Form2.Companycombo.SelectedIndex = Val(Utilfile0.CompanyNum0) - 1
         skiptag = 0
 
         'load the all setup to get the normal paper printing system
@@ -285,8 +285,8 @@ Partial Public Class Form1
                     If Val(pinSetup0.user0) < 1 Then
                         pinSetup0.user0 = "01"
                     End If
-                    salesCombo.SelectedIndex = CInt(Val(pinSetup0.user0) - 1)
-                    usernum = CInt(Val(pinSetup0.user0))
+                    salesCombo.SelectedIndex = Val(pinSetup0.user0) - 1
+                    usernum = Val(pinSetup0.user0)
                     Dim info1 As New DirectoryInfo(NetPath & "\pictures")
                     If Not info1.Exists Then
                         Directory.CreateDirectory(NetPath & "\pictures")

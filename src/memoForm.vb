@@ -14,8 +14,8 @@ Public Class memoForm
             saveone("MuSetup" + computer + ".fil", 0, 1, 7, compsetupln)
         End If
 
-        Me.Left = CInt(Val(CompSetup0.memoleft0))
-        Me.Top = CInt(Val(CompSetup0.memotop0))
+        Me.Left = Val(CompSetup0.memoleft0)
+        Me.Top = Val(CompSetup0.memotop0)
         Timermemo.Enabled = True
     End Sub
 
